@@ -1,0 +1,55 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Public WithEvents mnuExit As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuFile As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuCut As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuCopy As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuPaste As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuDelete As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuSep As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents mnuFind As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuRemoveDuplicates As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents mnuClearList As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuSelectAll As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuEdit As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuFilter As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuShowOnly As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuView As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuInsertAttachment As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuSignature As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuInsert As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuAddAddress As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuDeleteAddress As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuSep7 As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents mnuSettings As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuTools As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuHelpContents As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuHelpSearch As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuAbout As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuGoToOrder As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuSep10 As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents mnuGoFAQ As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuGoSupport As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuGoFeedback As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuGoToWhatsNew As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuGoHomePage As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuPSAWeb As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuRegSeparator As System.Windows.Forms.ToolStripSeparator
+    Public WithEvents mnuRegister As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuHelp As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuLastFileUsed_0 As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuLastFileUsed_1 As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuLastFileUsed_2 As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuLastFileUsed_3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuImportEmailAddress As ToolStripMenuItem
+    Friend WithEvents mnuImportOutlookAddressBook As ToolStripMenuItem
+    Friend WithEvents mnuImportOutlookContacts As ToolStripMenuItem
+    Friend WithEvents mnuImportOutlookMessages As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuOpenMessage As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuSaveMessageAs As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents mnuNewMessage As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tbbSendMail As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator8 As ToolStripSeparator
+End Class

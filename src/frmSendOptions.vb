@@ -1,0 +1,107 @@
+Friend Class frmSendOptions
+
+    Dim m_blnPassedValidation As Boolean = False
+
+	Private Sub cmdCancel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdCancel.Click
+		Me.Close()
+    End Sub
+
+
+    Private Sub cmdOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOK.Click
+
+        ' Reset on every press so an earlier valid attempt cannot let a later invalid one close
+        ' the dialog.
+        m_blnPassedValidation = False
+
+        If optSendNoDelay.Checked Then
+            SaveSetting("CysaNo", "Settings", "SendWithDelay", "False")
+            m_blnSendWithDelay = False
+            m_blnPassedValidation = True
+        Else
+
+            If txtNumMessages.Text = "" Then
+                MsgBoxAPI("Please enter the number of messages to send at a time", MsgBoxStyle.Exclamation, Nothing)
+                txtNumMessages.Focus()
+                Exit Sub
+            ElseIf txtNumSeconds.Text = "" Then
+                MsgBoxAPI("Please enter the number of seconds", MsgBoxStyle.Exclamation, Nothing)
+                txtNumSeconds.Focus()
+                Exit Sub
+            ElseIf Not IsNumeric(txtNumMessages.Text) Or txtNumMessages.Text.Contains(".") Then
+                MsgBoxAPI("Please enter only whole numbers for the message count", MsgBoxStyle.Exclamation, Nothing)
+                txtNumMessages.Focus()
+                txtNumMessages.SelectAll()
+                Exit Sub
+            ElseIf Not IsNumeric(txtNumSeconds.Text) Or txtNumSeconds.Text.Contains(".") Then
+                MsgBoxAPI("Please enter only whole numbers for the seconds", MsgBoxStyle.Exclamation, Nothing)
+                txtNumSeconds.Focus()
+                txtNumSeconds.SelectAll()
+                Exit Sub
+            ElseIf Integer.Parse(txtNumMessages.Text) < 1 Then
+                MsgBoxAPI("Please enter a number greater than 0", MsgBoxStyle.Exclamation, Nothing)
+                txtNumMessages.Focus()
+                txtNumMessages.SelectAll()
+                Exit Sub
+            ElseIf Integer.Parse(txtNumSeconds.Text) < 1 Then
+                MsgBoxAPI("Please enter a number greater than 0", MsgBoxStyle.Exclamation, Nothing)
+                txtNumSeconds.Focus()
+                txtNumSeconds.SelectAll()
+                Exit Sub
+            Else
+
+                'saves these variables
+                SaveSetting("CysaNo", "Settings", "SendWithDelay", "True")
+                SaveSetting("CysaNo", "Settings", "SendNumMessages", txtNumMessages.Text)
+                SaveSetting("CysaNo", "Settings", "SendNumSeconds", txtNumSeconds.Text)
+
+                ' The in-memory values are set together with the saved settings, so the current
+                ' session uses them without reading the settings back.
+                m_blnSendWithDelay = True
+                m_iNumMessagesPerDelay = Integer.Parse(txtNumMessages.Text)
+                m_iNumSecondsPerDelay = Integer.Parse(txtNumSeconds.Text)
+                m_blnPassedValidation = True
+
+            End If
+
+        End If
+    End Sub
+
+    Private Sub frmDeliveryOptions_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+
+        ' A missing setting reads as "False", which selects no-delay. Only the delay branch loads
+        ' the counts; otherwise the designer values 5 and 30 stay.
+        If GetSetting("CysaNo", "Settings", "SendWithDelay", "False") = "False" Then
+            'they don't want to send with delay
+            optSendNoDelay.Checked = True
+        Else
+            'they DO want to send with delay . . .
+            optSendWithDelay.Checked = True
+            txtNumMessages.Text = CStr(GetSetting("CysaNo", "Settings", "SendNumMessages", "5"))
+            txtNumSeconds.Text = CStr(GetSetting("CysaNo", "Settings", "SendNumSeconds", "60"))
+        End If
+
+    End Sub
+
+    Private Sub optSendNoDelay_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optSendNoDelay.CheckedChanged
+
+        txtNumMessages.Enabled = False
+        txtNumSeconds.Enabled = False
+
+    End Sub
+
+    Private Sub optSendWithDelay_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optSendWithDelay.CheckedChanged
+        txtNumMessages.Enabled = True
+        txtNumSeconds.Enabled = True
+    End Sub
+
+    Private Sub frmSendOptions_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+
+        ' OK's DialogResult closes the dialog after this Click handler runs, so cancelling here
+        ' keeps it open when validation failed. Cancel and Escape return Cancel and still close.
+        If Me.DialogResult = Windows.Forms.DialogResult.OK And Not m_blnPassedValidation Then
+            e.Cancel = True
+            Return
+        End If
+
+    End Sub
+End Class
