@@ -1348,8 +1348,8 @@ PROC_ERR:
         grdContacts.MultiSelect = True
     End Sub
     ''' <summary>
-    ''' Returns everything up to and including the last backslash, found by scanning from the end of
-    ''' the string.
+    ''' Returns everything up to and including the last directory separator, found by scanning from
+    ''' the end of the string.
     ''' </summary>
     Function GetPath(ByRef sPath As String) As String
         Dim n As Short
@@ -1357,7 +1357,7 @@ PROC_ERR:
             GetPath = ""
         Else
             Do
-                If Mid$(sPath, Len(sPath) - n, 1) = "\" Then
+                If Mid$(sPath, Len(sPath) - n, 1) = IO.Path.DirectorySeparatorChar Then
                     GetPath = Left$(sPath, Len(sPath) - n)
                     Exit Function
                 End If

@@ -1457,7 +1457,6 @@ Partial Friend Class frmMain
         'grdContacts
         '
         Me.grdContacts.AllowUserToDeleteRows = False
-        Me.grdContacts.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.DisplayedCells
         Me.grdContacts.AutoSizeRowsMode = System.Windows.Forms.DataGridViewAutoSizeRowsMode.DisplayedCellsExceptHeaders
         Me.grdContacts.BackgroundColor = System.Drawing.SystemColors.Window
         Me.grdContacts.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D

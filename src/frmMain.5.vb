@@ -362,6 +362,9 @@ Partial Friend Class frmMain
     End Sub
 	
     Private Sub frmMain_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+        ProgramCode.grdContacts = grdContacts
+        ConfigureDataSource()
+        ConfigureDataGrid()
         ' MAIN runs before the title and layout are set, so the Registered flag it may set is
         ' already known here.
         MAIN()

@@ -99,7 +99,7 @@ Partial Friend Class frmMain
 
     End Sub
 
-    Private Sub txtEmailBody_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub txtEmailBody_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtEmailBody.TextChanged
 
         m_blnMessageDirty = True
 
