@@ -90,6 +90,7 @@ Module StartupCode
 		End If
 		Application.DoEvents()
 		ShowHourGlass(True)
+		Globals.m_blnAlreadyStarted = False
 
 		Exit Sub
 WhoopsError:
