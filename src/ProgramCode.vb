@@ -384,7 +384,7 @@ PROC_ERR:
                 strText = LCase(Trim(grdContacts.Rows.Item(intRowIndex).Cells(1).FormattedValue))
                 If strText = strLast Then
                     ' Duplicate
-                    grdContacts.Rows.RemoveAt(intRowIndex)
+                    DeleteContact(intRowIndex)
                     m_blnListDirty = True
                     If Not IsDBNull(grdContacts.Rows.Item(intRowIndex).Cells(1).FormattedValue) Then
                         strLast = LCase(Trim(grdContacts.Rows.Item(intRowIndex).Cells(1).FormattedValue))
@@ -537,7 +537,11 @@ PROC_ERR:
         newRow(1) = EmailAddress
         newRow(2) = FirstName
         newRow(3) = LastName
+        ' Mono's grid, bound to an empty list, takes the first added row for the user's new row
+        ' and loses it, so the new row is taken away while that first row is added.
+        grdContacts.AllowUserToAddRows = ContactsDataTable.Rows.Count > 0
         ContactsDataTable.Rows.Add(newRow)
+        grdContacts.AllowUserToAddRows = True
         ContactsDataTable.AcceptChanges()
     End Sub
 
@@ -794,11 +798,15 @@ PROC_ERR:
     End Sub
     Sub DeleteSelectedContacts()
         For Each row As DataGridViewRow In grdContacts.SelectedRows
-            grdContacts.Rows.RemoveAt(row.Index)
+            DeleteContact(row.Index)
         Next
     End Sub
+    ''' <summary>
+    ''' Deletes through the list that the grid shows, because Mono's grid does not pass
+    ''' Rows.RemoveAt on to its data source.
+    ''' </summary>
     Sub DeleteContact(ByVal RowIndex As Integer)
-        grdContacts.Rows.RemoveAt(RowIndex)
+        ContactsDataTable.DefaultView.Delete(RowIndex)
     End Sub
 
     Sub DeleteItem(ByRef ThisListBox As System.Windows.Forms.ListBox)

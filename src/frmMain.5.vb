@@ -85,9 +85,11 @@ Partial Friend Class frmMain
 		' How many lines to a page
 		intLinesPerPage = CInt(intPageHeight / AFont.Height)
 		
-		' Printing area of the page:
+		' Printing area of the page, in points (hundredths of an inch x 0.72), because Mono
+		' measures text in points whatever the page unit is:
 		' left, top, width, height
-		Dim PageRectangle As New System.Drawing.RectangleF(CSng(intUsableLeftMarginWidth), CSng(intUsableTopMarginHeight), CSng(intPageWidth), CSng(intPageHeight))
+		e.Graphics.PageUnit = System.Drawing.GraphicsUnit.Point
+		Dim PageRectangle As New System.Drawing.RectangleF(CSng(intUsableLeftMarginWidth * 0.72), CSng(intUsableTopMarginHeight * 0.72), CSng(intPageWidth * 0.72), CSng(intPageHeight * 0.72))
 		' LineLimit lays out only whole lines, so the character count measured below ends on a
 		' line boundary and no line is split across pages.
 		Dim PageStringFormat As New System.Drawing.StringFormat(System.Drawing.StringFormatFlags.LineLimit)
@@ -97,7 +99,7 @@ Partial Friend Class frmMain
 		
 		' Measure what fits on this page, starting after
 		' the last character printed on the previous page
-        e.Graphics.MeasureString(Mid(ProgramCode.ContactListText, 1 + intPrintPointLast), AFont, New System.Drawing.SizeF(CSng(intPageWidth), CSng(intPageHeight)), PageStringFormat, dblCharsFitted, intLinesFitted)
+        e.Graphics.MeasureString(Mid(ProgramCode.ContactListText, 1 + intPrintPointLast), AFont, PageRectangle.Size, PageStringFormat, dblCharsFitted, intLinesFitted)
 		
         ' Print the text
         e.Graphics.DrawString(Mid(ProgramCode.ContactListText, 1 + intPrintPointLast), AFont, Brushes.Black, PageRectangle, PageStringFormat)

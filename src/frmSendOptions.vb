@@ -64,6 +64,9 @@ Friend Class frmSendOptions
             End If
 
         End If
+        ' Mono raises FormClosing when the button sets DialogResult, before this handler runs, so
+        ' a valid choice sets it again to close the dialog.
+        If m_blnPassedValidation Then Me.DialogResult = Windows.Forms.DialogResult.OK
     End Sub
 
     Private Sub frmDeliveryOptions_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
