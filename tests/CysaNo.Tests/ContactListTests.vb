@@ -1,0 +1,152 @@
+Imports System.Text.RegularExpressions
+
+Public Class ContactListTests
+
+    <Fact>
+    Public Sub OpenedListSavesBackUnchangedAndLandsInTheRecentFiles()
+        Ui.Run(Sub()
+                   Dim ListText As String = "ann@x.com" & vbTab & "Ann" & vbTab & "Lee" & vbCrLf &
+                                            "bob@y.org" & vbTab & vbTab & vbCrLf &
+                                            "cy@z.net" & vbTab & "Cy" & vbTab & "Zed" & vbCrLf
+                   Dim ListPath As String = Ui.HomeFile("lists/open.txt", ListText)
+                   Dim SavedPath As String = Ui.HomeFile("lists/saved.txt")
+                   Ui.NewList()
+                   Ui.Answer(Sub() Main.mnuOpen_Click(Main.mnuOpen, EventArgs.Empty), OnDialog:=Sub(Dialog) Ui.ChooseFile(Dialog, ListPath))
+                   Assert.Equal({"ann@x.com", "bob@y.org", "cy@z.net"}, Ui.Addresses())
+                   Assert.Equal("PC iMail 2006 (unregistered) - " & ListPath, Main.Text)
+                   Ui.Answer(Sub() Main.mnuSaveAs_Click(Main.mnuSaveAs, EventArgs.Empty), OnDialog:=Sub(Dialog) Ui.ChooseFile(Dialog, SavedPath))
+                   Assert.Equal(ListText, File.ReadAllText(SavedPath))
+                   Assert.Equal("&1 " & SavedPath, Main.mnuLastFileUsed_0.Text)
+                   Assert.Equal("&2 " & ListPath, Main.mnuLastFileUsed_1.Text)
+                   Ui.NewList()
+                   Main.mnuLastFileUsed_Click(Main.mnuLastFileUsed_1, EventArgs.Empty)
+                   Assert.Equal(3, GetContactRowCount())
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PrintedPagesHoldEveryContactLine()
+        Dim Started As Date = Date.Now
+        Ui.Run(Sub()
+                   Ui.NewList()
+                   For i As Integer = 1 To 150
+                       AddContact("person" & i & "@example.com", "First" & i, "Last" & i)
+                   Next
+                   Ui.Answer(Sub() Main.mnuPrint_Click(Main.mnuPrint, EventArgs.Empty), OnDialog:=Sub(Dialog) CType(Dialog.AcceptButton, Button).PerformClick())
+               End Sub)
+        Dim Printed As String = PrintedPdfText(Started)
+        For i As Integer = 1 To 150
+            Assert.Matches("person" & i & "@example\.com\s+First" & i & "\s+Last" & i & "\s", Printed)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' The text of the first PDF that the cups-pdf printer writes after Started, in the home
+    ''' folder that the system gives this user (cups-pdf ignores $HOME).
+    ''' </summary>
+    Private Function PrintedPdfText(ByVal Started As Date) As String
+        Dim UserHome As String = File.ReadLines("/etc/passwd").First(Function(l) l.StartsWith(Environment.UserName & ":")).Split(":"c)(5)
+        Dim PdfFolder As String = Path.Combine(UserHome, "PDF")
+        For Attempt As Integer = 1 To 120
+            Dim Pdf As FileInfo = If(Directory.Exists(PdfFolder), New DirectoryInfo(PdfFolder).GetFiles("*.pdf").FirstOrDefault(Function(f) f.LastWriteTime >= Started), Nothing)
+            If Pdf IsNot Nothing Then
+                Threading.Thread.Sleep(1000)
+                Using Extract As Process = Process.Start(New ProcessStartInfo("pdftotext", "-layout """ & Pdf.FullName & """ -") With {.RedirectStandardOutput = True, .UseShellExecute = False})
+                    Return Extract.StandardOutput.ReadToEnd()
+                End Using
+            End If
+            Threading.Thread.Sleep(500)
+        Next
+        Throw New TimeoutException("No PDF came from the printer in " & PdfFolder)
+    End Function
+
+    <Fact>
+    Public Sub DuplicateAddressesAreLeftOnceButForCaseAndSpaces()
+        Ui.Run(Sub()
+                   Ui.NewList()
+                   For Each Address As String In {"a@x.com", " A@X.com ", "b@y.com", "a@x.com", "c@z.com"}
+                       AddContact(Address)
+                   Next
+                   Main.mnuRemoveDuplicates_Click(Main.mnuRemoveDuplicates, EventArgs.Empty)
+                   Assert.Equal({"a@x.com", "b@y.com", "c@z.com"}, Ui.Addresses().Select(Function(a) a.Trim().ToLower()))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub FilterRemovesAddressesStartingWithTheTextAndShowOnlyKeepsThoseHoldingIt()
+        Ui.Run(Sub()
+                   Ui.NewList()
+                   For Each Address As String In {"bob@x.com", "Bob@y.com", "rob.bob@z.com", "al@x.com", "sal@w.com"}
+                       AddContact(Address)
+                   Next
+                   Ui.Answer(Sub() Main.mnuFilter_Click(Main.mnuFilter, EventArgs.Empty),
+                             OnDialog:=Sub(Dialog)
+                                           CType(Dialog, frmFilter).txtFilter.Text = "BOB"
+                                           CType(Dialog, frmFilter).cmdApplyFilter.PerformClick()
+                                       End Sub)
+                   Assert.Equal({"rob.bob@z.com", "al@x.com", "sal@w.com"}, Ui.Addresses())
+                   Ui.Answer(Sub() Main.mnuShowOnly_Click(Main.mnuShowOnly, EventArgs.Empty),
+                             OnDialog:=Sub(Dialog)
+                                           CType(Dialog, frmSearch).txtShowOnly.Text = "AL"
+                                           CType(Dialog, frmSearch).cmdSearch.PerformClick()
+                                       End Sub)
+                   Assert.Equal({"al@x.com", "sal@w.com"}, Ui.Addresses())
+                   Assert.True(m_blnListDirty)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AddedContactIsANewRowAndAnEmptyAddressIsRefused()
+        Ui.Run(Sub()
+                   Dim StayedOpen As Boolean
+                   Ui.NewList()
+                   Main.txtFindAddress.Text = ""
+                   Ui.Answer(Sub() Main.mnuAddAddress_Click(Main.mnuAddAddress, EventArgs.Empty),
+                             OnDialog:=Sub(Dialog)
+                                           Dim AddContact As frmAddContact = CType(Dialog, frmAddContact)
+                                           AddContact.cmdOK.PerformClick()
+                                           StayedOpen = AddContact.Visible
+                                           AddContact.txtAddress.Text = "new@x.com"
+                                           AddContact.txtFirstName.Text = "New"
+                                           AddContact.txtLastName.Text = "Person"
+                                           AddContact.cmdOK.PerformClick()
+                                       End Sub)
+                   Assert.True(StayedOpen)
+                   Assert.Equal({"Please enter an email address."}, Ui.Messages)
+                   Assert.Equal("new@x.com" & vbTab & "New" & vbTab & "Person", FormatContact(0))
+                   Assert.Equal(1, GetContactRowCount())
+                   Assert.True(m_blnListDirty)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub DeletedContactsAreGone()
+        Ui.Run(Sub()
+                   Ui.NewList()
+                   For Each Address As String In {"a@x.com", "b@x.com", "c@x.com", "d@x.com"}
+                       AddContact(Address)
+                   Next
+                   Main.ActiveControl = Main.grdContacts
+                   Main.grdContacts.ClearSelection()
+                   Main.grdContacts.Rows(1).Selected = True
+                   Main.grdContacts.Rows(3).Selected = True
+                   Main.mnuDeleteAddress_Click(Main.mnuDeleteAddress, EventArgs.Empty)
+                   Assert.Equal({"a@x.com", "c@x.com"}, Ui.Addresses())
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AddressesInTextBecomeRowsOnceEachWhenDuplicatesAreRemoved()
+        Ui.Run(Sub()
+                   Ui.NewList()
+                   SaveSetting("CysaNo", "Settings", "Duplicates", "1")
+                   Try
+                       ExtractAddressesFromText("Write to ann@x.com, or Bob.Smith@mail.example.org; not to a@b or ann@x.com again.")
+                   Finally
+                       SaveSetting("CysaNo", "Settings", "Duplicates", "0")
+                   End Try
+                   Assert.Equal({"ann@x.com", "Bob.Smith@mail.example.org"}, Ui.Addresses())
+               End Sub)
+    End Sub
+
+End Class
