@@ -1022,8 +1022,8 @@ PROC_ERR:
     End Sub
     Function GetClipBoardText() As String
         Dim ddat As System.Windows.Forms.IDataObject = Clipboard.GetDataObject()
-        ' Returns "" when the clipboard holds no text.
-        If ddat.GetDataPresent(DataFormats.Text) Then
+        ' Returns "" when the clipboard holds no text; an empty clipboard gives Nothing on Mono.
+        If ddat IsNot Nothing AndAlso ddat.GetDataPresent(DataFormats.Text) Then
             GetClipBoardText = CType(ddat.GetData(DataFormats.Text), String)
         Else
             GetClipBoardText = ""

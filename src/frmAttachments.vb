@@ -54,8 +54,12 @@ Friend Class frmAttachments
 		DeleteItem(Me.lstAttachments)
 	End Sub
 
+	''' <summary>
+	''' Ends the dialog through its DialogResult, which hides it without closing it: on Mono, a
+	''' modal dialog ended by Hide leaves the main window disabled.
+	''' </summary>
 	Private Sub cmdOK_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdOK.Click
-		Me.Hide()
+		Me.DialogResult = System.Windows.Forms.DialogResult.OK
 	End Sub
 	
 	Private Sub cmdRemoveAll_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdRemoveAll.Click

@@ -46,10 +46,10 @@ Partial Friend Class frmFilter
 			Msg = ProgramCode.MsgBoxAPI("Please enter text to filter.", MsgBoxStyle.Information, Nothing)
 			Exit Sub
 		End If
-		' This button sets no DialogResult; Hide, not the click, closes the dialog, with the busy
-		' cursor already on.
+		' The button itself sets no DialogResult; setting it here ends the dialog, with the busy
+		' cursor already on. (On Mono a modal dialog ended by Hide leaves the main window disabled.)
 		ProgramCode.ShowHourGlass(True)
-		Hide()
+		DialogResult = System.Windows.Forms.DialogResult.OK
 		ProgramCode.RemoveMatchingContacts(txtFilter.Text)
 		ProgramCode.ShowHourGlass(False)
 	End Sub

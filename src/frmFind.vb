@@ -46,7 +46,9 @@ Friend Class frmFind
 	Private Sub cmdFind_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdFind.Click
 		If txtSearchCriteria.Text <> "" Then
 			Call ShowHourGlass(True)
-			Me.Hide()
+			' Ended through DialogResult: on Mono a modal dialog ended by Hide leaves the main
+			' window disabled.
+			Me.DialogResult = System.Windows.Forms.DialogResult.OK
 			' The extra parentheses pass a copy of the text, so the callee cannot write back into
 			' the box.
 			Call SelectMatchingContact((txtSearchCriteria.Text))

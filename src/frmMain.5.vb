@@ -165,8 +165,9 @@ Partial Friend Class frmMain
 			mnuClearList.Enabled = True
 		End If
         ' Checked last so Paste follows the clipboard alone, overriding the earlier settings. It
-        ' is enabled only when text is on the clipboard.
-        If Clipboard.GetDataObject().GetDataPresent(DataFormats.Text) Then
+        ' is enabled only when text is on the clipboard. ContainsText also answers an empty
+        ' clipboard, which gives no data object on Mono.
+        If Clipboard.ContainsText(TextDataFormat.Text) Then
 			mnuPaste.Enabled = True
 		Else
 			mnuPaste.Enabled = False

@@ -85,6 +85,7 @@ Public Class ContactListTests
                                            CType(Dialog, frmFilter).cmdApplyFilter.PerformClick()
                                        End Sub)
                    Assert.Equal({"rob.bob@z.com", "al@x.com", "sal@w.com"}, Ui.Addresses())
+                   Assert.True(Main.Enabled)
                    Ui.Answer(Sub() Main.mnuShowOnly_Click(Main.mnuShowOnly, EventArgs.Empty),
                              OnDialog:=Sub(Dialog)
                                            CType(Dialog, frmSearch).txtShowOnly.Text = "AL"
@@ -92,6 +93,7 @@ Public Class ContactListTests
                                        End Sub)
                    Assert.Equal({"al@x.com", "sal@w.com"}, Ui.Addresses())
                    Assert.True(m_blnListDirty)
+                   Assert.True(Main.Enabled)
                End Sub)
     End Sub
 
