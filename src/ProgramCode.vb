@@ -1392,7 +1392,12 @@ PROC_ERR:
     End Function
     Sub GoToWebSite(ByRef URL As String)
         Dim t_Site As System.Diagnostics.Process
-        t_Site = System.Diagnostics.Process.Start(URL)
+        ' Mono hands a URL to no browser, so on Unix the desktop's xdg-open is asked to open it.
+        If Environment.OSVersion.Platform = PlatformID.Unix Then
+            t_Site = System.Diagnostics.Process.Start("xdg-open", URL)
+        Else
+            t_Site = System.Diagnostics.Process.Start(URL)
+        End If
 
     End Sub
     Sub SetStatusBarText(Text As String)

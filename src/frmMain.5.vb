@@ -683,8 +683,8 @@ Partial Friend Class frmMain
 
         If Me.grdContacts.RowCount > 1 Then
             ' Closing first means the dialog opens fresh each time.
-            frmExtractFromURL.Close()
-            frmExtractFromURL.ShowDialog()
+            frmFind.Close()
+            frmFind.ShowDialog()
             ' The list is marked changed whether or not the dialog altered anything.
             m_blnListDirty = True
         Else

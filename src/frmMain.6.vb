@@ -418,8 +418,7 @@ FileNotFound:
                 SetStatusBarText("Copying selected contact (" & i & ")")
                 System.Windows.Forms.Application.DoEvents()
 
-                ' The argument is the position within the selection, not the grid row index.
-                strContact = FormatContact(x)
+                strContact = FormatContact(objCurrentRow.Index)
 
                 ClipBoardBuffer = ClipBoardBuffer & strContact & vbNewLine
 

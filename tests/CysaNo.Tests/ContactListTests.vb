@@ -122,6 +122,79 @@ Public Class ContactListTests
     End Sub
 
     <Fact>
+    Public Sub CopiedRowsPasteBackAsTheSameContacts()
+        Ui.Run(Sub()
+                   Ui.NewList()
+                   For Each Contact As String() In {({"a@x.com", "Al", "A"}), ({"b@x.com", "Bea", "B"}), ({"c@x.com", "Cy", "C"}), ({"d@x.com", "Di", "D"})}
+                       AddContact(Contact(0), Contact(1), Contact(2))
+                   Next
+                   Main.ActiveControl = Main.grdContacts
+                   Main.grdContacts.ClearSelection()
+                   Main.grdContacts.Rows(1).Selected = True
+                   Main.grdContacts.Rows(3).Selected = True
+                   Main.mnuCopy_Click(Main.mnuCopy, EventArgs.Empty)
+                   Ui.NewList()
+                   Main.ActiveControl = Main.grdContacts
+                   Main.mnuPaste_Click(Main.mnuPaste, EventArgs.Empty)
+                   Assert.Equal({"b@x.com" & vbTab & "Bea" & vbTab & "B", "d@x.com" & vbTab & "Di" & vbTab & "D"},
+                                Enumerable.Range(0, GetContactRowCount()).Select(Function(i) FormatContact(i)).OrderBy(Function(c) c))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub FindSelectsTheFirstContactStartingWithTheTextAndRefusesEmptyText()
+        Ui.Run(Sub()
+                   Ui.NewList()
+                   For Each Address As String In {"al@x.com", "bob@x.com", "Bobby@y.com", "rob@z.com"}
+                       AddContact(Address)
+                   Next
+                   Dim FindText As New Queue(Of String)({"", "BOB"})
+                   Ui.Answer(Sub() Main.mnuFind_Click(Main.mnuFind, EventArgs.Empty),
+                             OnDialog:=Sub(Dialog)
+                                           Dim Find As frmFind = CType(Dialog, frmFind)
+                                           Do While FindText.Count > 0
+                                               Find.txtSearchCriteria.Text = FindText.Dequeue()
+                                               Find.cmdFind.PerformClick()
+                                           Loop
+                                       End Sub)
+                   Assert.Equal({"Please enter text to search for."}, Ui.Messages)
+                   Assert.Equal({1}, Main.grdContacts.SelectedRows.Cast(Of DataGridViewRow).Select(Function(r) r.Index))
+                   Assert.True(Main.Enabled)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AddressesOfAWebPageBecomeRowsAndABadUrlIsRefused()
+        Dim Port As Integer
+        Dim Probe As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        Probe.Start()
+        Port = CType(Probe.LocalEndpoint, Net.IPEndPoint).Port
+        Probe.Stop()
+        Using Server As New Net.HttpListener()
+            Server.Prefixes.Add("http://127.0.0.1:" & Port & "/")
+            Server.Start()
+            Server.BeginGetContext(Sub(Result)
+                                       Dim Context As Net.HttpListenerContext = Server.EndGetContext(Result)
+                                       Dim Page As Byte() = Text.Encoding.UTF8.GetBytes("<html><body>Write to <a href=""mailto:web@page.org"">web@page.org</a> or sales@shop.example.com.</body></html>")
+                                       Context.Response.OutputStream.Write(Page, 0, Page.Length)
+                                       Context.Response.Close()
+                                   End Sub, Nothing)
+            Ui.Run(Sub()
+                       Ui.NewList()
+                       For Each Url As String In {"http://127.0.0.1:" & Port & "/contacts.html", "not a url"}
+                           Ui.Answer(Sub() Main.mnuExtractFromWebPage.PerformClick(),
+                                     OnDialog:=Sub(Dialog)
+                                                   CType(Dialog, frmExtractFromURL).txtURL.Text = Url
+                                                   CType(Dialog, frmExtractFromURL).cmdExtract.PerformClick()
+                                               End Sub)
+                       Next
+                       Assert.Equal({"Please enter a valid URL"}, Ui.Messages)
+                       Assert.Equal({"web@page.org", "web@page.org", "sales@shop.example.com"}, Ui.Addresses())
+                   End Sub)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub DeletedContactsAreGone()
         Ui.Run(Sub()
                    Ui.NewList()

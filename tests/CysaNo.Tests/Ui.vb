@@ -45,10 +45,11 @@ Friend Module Ui
 
     ''' <summary>
     ''' Runs Body as a user at the screen: each message box it shows is closed with Reply, and
-    ''' each other dialog is handed once to OnDialog, which fills it in and clicks its buttons.
+    ''' each other modal dialog is handed once to OnDialog, which fills it in and clicks its buttons.
     ''' </summary>
     Public Sub Answer(ByVal Body As Action, Optional ByVal Reply As DialogResult = DialogResult.OK, Optional ByVal OnDialog As Action(Of Form) = Nothing)
         Dim Seen As New HashSet(Of Form)(Application.OpenForms.Cast(Of Form))
+        Dim DialogFailure As Exception = Nothing
         Dim Watch As New Timer With {.Interval = 100}
         AddHandler Watch.Tick, Sub()
                                    For Each Box As Form In Application.OpenForms.Cast(Of Form).ToList()
@@ -56,9 +57,16 @@ Friend Module Ui
                                            Dim TextField = Box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                                            Messages.Add(If(TextField Is Nothing, Box.Text, CStr(TextField.GetValue(Box))))
                                            Box.DialogResult = Reply
-                                       ElseIf Box.Visible AndAlso Seen.Add(Box) AndAlso OnDialog IsNot Nothing Then
+                                       ElseIf Box.Visible AndAlso Box.Modal AndAlso Seen.Add(Box) AndAlso OnDialog IsNot Nothing Then
                                            Dim Dialog As Form = Box
-                                           Box.BeginInvoke(New MethodInvoker(Sub() OnDialog(Dialog)))
+                                           Box.BeginInvoke(New MethodInvoker(Sub()
+                                                                                 Try
+                                                                                     OnDialog(Dialog)
+                                                                                 Catch ex As Exception
+                                                                                     DialogFailure = ex
+                                                                                     Dialog.Close()
+                                                                                 End Try
+                                                                             End Sub))
                                        End If
                                    Next
                                End Sub
@@ -69,6 +77,7 @@ Friend Module Ui
         Finally
             Watch.Dispose()
         End Try
+        If DialogFailure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(DialogFailure).Throw()
     End Sub
 
     ''' <summary>Starts an empty, unchanged contact list, as File > New does.</summary>
