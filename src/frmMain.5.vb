@@ -307,7 +307,12 @@ Partial Friend Class frmMain
 	
     Public Sub mnuHelpSearch_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuHelpSearch.Click
 		
-		System.Windows.Forms.Help.ShowHelpIndex(Me, "CysaNo.chm")
+		' Mono's help index call does nothing, so on Unix the help file itself is opened.
+		If Environment.OSVersion.Platform = PlatformID.Unix Then
+			System.Windows.Forms.Help.ShowHelp(Me, "CysaNo.chm")
+		Else
+			System.Windows.Forms.Help.ShowHelpIndex(Me, "CysaNo.chm")
+		End If
 		ResetStatusBarText()
 		
 	End Sub

@@ -57,7 +57,12 @@ Friend Class frmRegister
 	End Sub
 
 	Private Sub cmdHelp_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdHelp.Click
-		System.Windows.Forms.Help.ShowHelp(Me, "CysaNo.chm", HelpNavigator.Topic, "html\pcim3bon.htm")
+		' Mono's help call for a topic does nothing, so on Unix the help file itself is opened.
+		If Environment.OSVersion.Platform = PlatformID.Unix Then
+			System.Windows.Forms.Help.ShowHelp(Me, "CysaNo.chm")
+		Else
+			System.Windows.Forms.Help.ShowHelp(Me, "CysaNo.chm", HelpNavigator.Topic, "html\pcim3bon.htm")
+		End If
 	End Sub
 
 	''' <summary>
