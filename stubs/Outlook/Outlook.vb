@@ -99,15 +99,10 @@ Namespace Microsoft.Office.Interop.Outlook
         End Property
     End Class
 
-    Public Class Folders
+    ''' <summary>The subfolders, address books or entries of a store folder, counted from 1.</summary>
+    Public MustInherit Class StoreList(Of T)
         Implements IEnumerable
-        Private m_List As New List(Of MAPIFolder)
-
-        Friend Sub New(ByVal FolderPath As String)
-            For Each strDir As String In SortedEntries(FolderPath, True)
-                m_List.Add(New MAPIFolder(strDir))
-            Next
-        End Sub
+        Friend m_List As New List(Of T)
 
         Public ReadOnly Property Count() As Integer
             Get
@@ -115,7 +110,7 @@ Namespace Microsoft.Office.Interop.Outlook
             End Get
         End Property
 
-        Default Public ReadOnly Property Item(ByVal Index As Object) As MAPIFolder
+        Default Public ReadOnly Property Item(ByVal Index As Object) As T
             Get
                 Return m_List(CInt(Index) - 1)
             End Get
@@ -124,6 +119,16 @@ Namespace Microsoft.Office.Interop.Outlook
         Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
             Return m_List.GetEnumerator()
         End Function
+    End Class
+
+    Public Class Folders
+        Inherits StoreList(Of MAPIFolder)
+
+        Friend Sub New(ByVal FolderPath As String)
+            For Each strDir As String In SortedEntries(FolderPath, True)
+                m_List.Add(New MAPIFolder(strDir))
+            Next
+        End Sub
     End Class
 
     ''' <summary>The items of a folder, counted from 1. GetNext starts at the first item.</summary>
@@ -217,30 +222,13 @@ Namespace Microsoft.Office.Interop.Outlook
     End Class
 
     Public Class AddressLists
-        Implements IEnumerable
-        Private m_List As New List(Of AddressList)
+        Inherits StoreList(Of AddressList)
 
         Friend Sub New(ByVal FolderPath As String)
             For Each strDir As String In SortedEntries(FolderPath, True)
                 m_List.Add(New AddressList(strDir))
             Next
         End Sub
-
-        Public ReadOnly Property Count() As Integer
-            Get
-                Return m_List.Count
-            End Get
-        End Property
-
-        Default Public ReadOnly Property Item(ByVal Index As Object) As AddressList
-            Get
-                Return m_List(CInt(Index) - 1)
-            End Get
-        End Property
-
-        Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
-            Return m_List.GetEnumerator()
-        End Function
     End Class
 
     Public Class AddressList
@@ -254,8 +242,7 @@ Namespace Microsoft.Office.Interop.Outlook
     End Class
 
     Public Class AddressEntries
-        Implements IEnumerable
-        Private m_List As New List(Of AddressEntry)
+        Inherits StoreList(Of AddressEntry)
 
         Friend Sub New(ByVal FolderPath As String)
             For Each strFile As String In SortedEntries(FolderPath, False)
@@ -264,22 +251,6 @@ Namespace Microsoft.Office.Interop.Outlook
                 End If
             Next
         End Sub
-
-        Public ReadOnly Property Count() As Integer
-            Get
-                Return m_List.Count
-            End Get
-        End Property
-
-        Default Public ReadOnly Property Item(ByVal Index As Object) As AddressEntry
-            Get
-                Return m_List(CInt(Index) - 1)
-            End Get
-        End Property
-
-        Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
-            Return m_List.GetEnumerator()
-        End Function
     End Class
 
     Public Class AddressEntry
