@@ -539,7 +539,7 @@ PROC_ERR:
         newRow(3) = LastName
         ' Mono's grid, bound to an empty list, takes the first added row for the user's new row
         ' and loses it, so the new row is taken away while that first row is added.
-        grdContacts.AllowUserToAddRows = ContactsDataTable.Rows.Count > 0
+        grdContacts.AllowUserToAddRows = ContactsDataTable.DefaultView.Count > 0
         ContactsDataTable.Rows.Add(newRow)
         grdContacts.AllowUserToAddRows = True
         ContactsDataTable.AcceptChanges()

@@ -207,6 +207,10 @@ Public Class ContactListTests
                    Main.grdContacts.Rows(3).Selected = True
                    Main.mnuDeleteAddress_Click(Main.mnuDeleteAddress, EventArgs.Empty)
                    Assert.Equal({"a@x.com", "c@x.com"}, Ui.Addresses())
+                   Main.mnuSelectAll_Click(Main.mnuSelectAll, EventArgs.Empty)
+                   Main.mnuDelete_Click(Main.mnuDelete, EventArgs.Empty)
+                   AddContact("e@x.com")
+                   Assert.Equal({"e@x.com"}, Ui.Addresses())
                End Sub)
     End Sub
 
