@@ -63,10 +63,7 @@ Public Class ContactListTests
     <Fact>
     Public Sub DuplicateAddressesAreLeftOnceButForCaseAndSpaces()
         Ui.Run(Sub()
-                   Ui.NewList()
-                   For Each Address As String In {"a@x.com", " A@X.com ", "b@y.com", "a@x.com", "c@z.com"}
-                       AddContact(Address)
-                   Next
+                   Ui.NewList("a@x.com", " A@X.com ", "b@y.com", "a@x.com", "c@z.com")
                    Main.mnuRemoveDuplicates_Click(Main.mnuRemoveDuplicates, EventArgs.Empty)
                    Assert.Equal({"a@x.com", "b@y.com", "c@z.com"}, Ui.Addresses().Select(Function(a) a.Trim().ToLower()))
                End Sub)
@@ -75,10 +72,7 @@ Public Class ContactListTests
     <Fact>
     Public Sub FilterRemovesAddressesStartingWithTheTextAndShowOnlyKeepsThoseHoldingIt()
         Ui.Run(Sub()
-                   Ui.NewList()
-                   For Each Address As String In {"bob@x.com", "Bob@y.com", "rob.bob@z.com", "al@x.com", "sal@w.com"}
-                       AddContact(Address)
-                   Next
+                   Ui.NewList("bob@x.com", "Bob@y.com", "rob.bob@z.com", "al@x.com", "sal@w.com")
                    Ui.Answer(Sub() Main.mnuFilter_Click(Main.mnuFilter, EventArgs.Empty),
                              OnDialog:=Sub(Dialog)
                                            CType(Dialog, frmFilter).txtFilter.Text = "BOB"
@@ -128,10 +122,7 @@ Public Class ContactListTests
                    For Each Contact As String() In {({"a@x.com", "Al", "A"}), ({"b@x.com", "Bea", "B"}), ({"c@x.com", "Cy", "C"}), ({"d@x.com", "Di", "D"})}
                        AddContact(Contact(0), Contact(1), Contact(2))
                    Next
-                   Main.ActiveControl = Main.grdContacts
-                   Main.grdContacts.ClearSelection()
-                   Main.grdContacts.Rows(1).Selected = True
-                   Main.grdContacts.Rows(3).Selected = True
+                   Ui.SelectRows(1, 3)
                    Main.mnuCopy_Click(Main.mnuCopy, EventArgs.Empty)
                    Ui.NewList()
                    Main.ActiveControl = Main.grdContacts
@@ -144,10 +135,7 @@ Public Class ContactListTests
     <Fact>
     Public Sub FindSelectsTheFirstContactStartingWithTheTextAndRefusesEmptyText()
         Ui.Run(Sub()
-                   Ui.NewList()
-                   For Each Address As String In {"al@x.com", "bob@x.com", "Bobby@y.com", "rob@z.com"}
-                       AddContact(Address)
-                   Next
+                   Ui.NewList("al@x.com", "bob@x.com", "Bobby@y.com", "rob@z.com")
                    Dim FindText As New Queue(Of String)({"", "BOB"})
                    Ui.Answer(Sub() Main.mnuFind_Click(Main.mnuFind, EventArgs.Empty),
                              OnDialog:=Sub(Dialog)
@@ -197,14 +185,8 @@ Public Class ContactListTests
     <Fact>
     Public Sub DeletedContactsAreGone()
         Ui.Run(Sub()
-                   Ui.NewList()
-                   For Each Address As String In {"a@x.com", "b@x.com", "c@x.com", "d@x.com"}
-                       AddContact(Address)
-                   Next
-                   Main.ActiveControl = Main.grdContacts
-                   Main.grdContacts.ClearSelection()
-                   Main.grdContacts.Rows(1).Selected = True
-                   Main.grdContacts.Rows(3).Selected = True
+                   Ui.NewList("a@x.com", "b@x.com", "c@x.com", "d@x.com")
+                   Ui.SelectRows(1, 3)
                    Main.mnuDeleteAddress_Click(Main.mnuDeleteAddress, EventArgs.Empty)
                    Assert.Equal({"a@x.com", "c@x.com"}, Ui.Addresses())
                    Main.mnuSelectAll_Click(Main.mnuSelectAll, EventArgs.Empty)

@@ -54,10 +54,7 @@ Public Class OutlookTests
     Public Sub SendersOfMessagesAskingForRemovalLeaveTheList()
         Ui.Run(Sub()
                    WriteStore()
-                   Ui.NewList()
-                   For Each Address As String In {"ann@x.com", "bob@y.org", "BOB@y.org", "dan@w.com", "eve@v.com"}
-                       AddContact(Address)
-                   Next
+                   Ui.NewList("ann@x.com", "bob@y.org", "BOB@y.org", "dan@w.com", "eve@v.com")
                    Ui.Answer(Sub() Main.ProcessRemoveRequestsToolStripMenuItem.PerformClick(),
                              OnDialog:=Sub(Dialog)
                                            Dim Removes As frmRemoves = TryCast(Dialog, frmRemoves)

@@ -80,10 +80,22 @@ Friend Module Ui
         If DialogFailure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(DialogFailure).Throw()
     End Sub
 
-    ''' <summary>Starts an empty, unchanged contact list, as File > New does.</summary>
-    Public Sub NewList()
+    ''' <summary>Starts an empty, unchanged contact list, as File > New does, then adds Addresses.</summary>
+    Public Sub NewList(ParamArray Addresses As String())
         m_blnListDirty = False
         Main.mnuNew_Click(Main.mnuNew, EventArgs.Empty)
+        For Each Address As String In Addresses
+            AddContact(Address)
+        Next
+    End Sub
+
+    ''' <summary>Selects the grid's rows at Indexes, with the grid focused, as a user's clicks do.</summary>
+    Public Sub SelectRows(ParamArray Indexes As Integer())
+        Main.ActiveControl = Main.grdContacts
+        Main.grdContacts.ClearSelection()
+        For Each Index As Integer In Indexes
+            Main.grdContacts.Rows(Index).Selected = True
+        Next
     End Sub
 
     ''' <summary>The addresses in the grid, top to bottom.</summary>
