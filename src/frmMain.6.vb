@@ -117,7 +117,7 @@ Partial Friend Class frmMain
         If m_blnMessageDirty Then
             Confirmation = MsgBoxAPI("Save message changes?", vbQuestion + vbYesNoCancel)
             If Confirmation = vbYes Then
-                SaveMessage()
+                mnuSaveMessage_Click(mnuSaveMessage, New System.EventArgs())
             ElseIf Confirmation = vbCancel Then
                 Exit Sub
             End If

@@ -99,12 +99,14 @@ Friend Class frmSendOptions
 
     Private Sub frmSendOptions_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
-        ' OK's DialogResult closes the dialog after this Click handler runs, so cancelling here
-        ' keeps it open when validation failed. Cancel and Escape return Cancel and still close.
+        ' OK's DialogResult closes the dialog, so cancelling here keeps it open when validation
+        ' failed. Cancel and Escape return Cancel and still close. On Mono this runs before
+        ' cmdOK_Click, so the flag is cleared as the dialog closes and the next use starts unvalidated.
         If Me.DialogResult = Windows.Forms.DialogResult.OK And Not m_blnPassedValidation Then
             e.Cancel = True
             Return
         End If
+        m_blnPassedValidation = False
 
     End Sub
 End Class

@@ -19,6 +19,26 @@ Public Class MessageTests
     End Sub
 
     <Fact>
+    Public Sub NewMessageAnsweredYesAsksForANameForAMessageNeverSaved()
+        Ui.Run(Sub()
+                   Dim MessagePath As String = Ui.HomeFile("messages/unsaved.htm")
+                   m_blnMessageDirty = False
+                   Main.mnuNewMessage.PerformClick()
+                   Main.txtEmailBody.SelectedHtml = "<p>Never saved</p>"
+                   Dim Titles As New List(Of String)
+                   Ui.Answer(Sub() Main.mnuNewMessage.PerformClick(), DialogResult.Yes,
+                             Sub(Dialog)
+                                 Titles.Add(Dialog.Text)
+                                 Ui.ChooseFile(Dialog, MessagePath)
+                             End Sub)
+                   Assert.Equal({"Save message changes?"}, Ui.Messages)
+                   Assert.Equal({"Save Message As"}, Titles)
+                   Assert.Contains("Never saved", File.ReadAllText(MessagePath))
+                   Assert.Equal("", Main.txtEmailBody.InnerText)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub AttachedFilesAreAddedOnceEachAndRemovedAll()
         Ui.Run(Sub()
                    Dim Report As String = Ui.HomeFile("attach/report.txt", "report")

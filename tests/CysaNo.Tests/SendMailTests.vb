@@ -62,6 +62,48 @@ Public Class SendMailTests
     End Sub
 
     <Fact>
+    Public Sub SendOptionsStaysOpenOnAnInvalidCountAfterAValidUse()
+        Using Sink As New SmtpSink()
+            Dim StillOpen As Boolean
+            Ui.Run(Sub()
+                       UseSettings(SETTING_MAIL_FORMAT_HTML, SETTING_MAIL_PRIORITY_NORMAL)
+                       SaveSetting("CysaNo", "Settings", "BccAddress", "")
+                       Ui.NewList("ann@x.com")
+                       Main.txtEmailSubject.Text = "Hello"
+                       Main.txtEmailBody.InnerText = "Hi"
+                       Try
+                           Ui.Answer(Sub() Main.mnuSend_Click(Main.mnuSend, EventArgs.Empty),
+                                     OnDialog:=Sub(Dialog)
+                                                   If TypeOf Dialog Is frmSendOptions Then CType(Dialog, frmSendOptions).cmdOK.PerformClick()
+                                               End Sub)
+                           Assert.Single(Sink.Messages)
+                           Ui.Answer(Sub() Main.mnuSend_Click(Main.mnuSend, EventArgs.Empty),
+                                     OnDialog:=Sub(Dialog)
+                                                   Dim Options As frmSendOptions = TryCast(Dialog, frmSendOptions)
+                                                   If Options Is Nothing Then Exit Sub
+                                                   Options.optSendWithDelay.Checked = True
+                                                   Options.txtNumMessages.Text = "two"
+                                                   Options.cmdOK.PerformClick()
+                                                   ' A while later, as a user would, the dialog is looked at and cancelled.
+                                                   Dim Later As New Timer With {.Interval = 500}
+                                                   AddHandler Later.Tick, Sub()
+                                                                              Later.Dispose()
+                                                                              StillOpen = Options.Visible
+                                                                              Options.cmdCancel.PerformClick()
+                                                                          End Sub
+                                                   Later.Start()
+                                               End Sub)
+                           Assert.Equal({"Please enter only whole numbers for the message count"}, Ui.Messages)
+                       Finally
+                           MyProject.Forms.frmSendOptions = Nothing
+                       End Try
+                   End Sub)
+            Assert.True(StillOpen)
+            Assert.Single(Sink.Messages)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub FormatAndPrioritySettingsChooseTheMailsTypeAndPriority()
         Using Sink As New SmtpSink()
             Ui.Run(Sub()
