@@ -9,8 +9,8 @@ Friend Class frmSendOptions
 
     Private Sub cmdOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOK.Click
 
-        ' Reset on every press so an earlier valid attempt cannot let a later invalid one close
-        ' the dialog.
+        ' Reset on every press. On Mono FormClosing has already run for this press, so the flag
+        ' left by an earlier use is cleared there, as the dialog closes.
         m_blnPassedValidation = False
 
         If optSendNoDelay.Checked Then
