@@ -9,10 +9,6 @@ Friend Class frmSendOptions
 
     Private Sub cmdOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOK.Click
 
-        ' Reset on every press. On Mono FormClosing has already run for this press, so the flag
-        ' left by an earlier use is cleared there, as the dialog closes.
-        m_blnPassedValidation = False
-
         If optSendNoDelay.Checked Then
             SaveSetting("CysaNo", "Settings", "SendWithDelay", "False")
             m_blnSendWithDelay = False
@@ -100,8 +96,9 @@ Friend Class frmSendOptions
     Private Sub frmSendOptions_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
         ' OK's DialogResult closes the dialog, so cancelling here keeps it open when validation
-        ' failed. Cancel and Escape return Cancel and still close. On Mono this runs before
-        ' cmdOK_Click, so the flag is cleared as the dialog closes and the next use starts unvalidated.
+        ' failed. Cancel and Escape return Cancel and still close. The form is used again for each
+        ' send and, on Mono, this runs before cmdOK_Click, so the flag is cleared as the dialog
+        ' closes: each use starts unvalidated.
         If Me.DialogResult = Windows.Forms.DialogResult.OK And Not m_blnPassedValidation Then
             e.Cancel = True
             Return
