@@ -140,5 +140,5 @@ Module Globals
 	Public Const LB_SETTOPINDEX As Short = &H197s
 	Public Const HELP_FILE_NAME As String = "CysaNo.chm"
 
-	Public Declare Function SendMessage Lib "user32" Alias "SendMessageA" (ByVal hwnd As Integer, ByVal wMsg As Integer, ByRef wParam As Integer, <System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.AnsiBStr)> ByRef lParam As String) As Integer
+	Public Declare Function SendMessage Lib "user32" Alias "SendMessageA" (ByVal hwnd As Integer, ByVal wMsg As Integer, ByVal wParam As Integer, ByVal lParam As String) As Integer
 End Module

@@ -11,6 +11,8 @@ Module ProgramCode
     Public ContactsDataTable As DataTable
     Public grdContacts As DataGridView
     Private NumEmailAddresses As Long = 0
+    ' The grid row of each recipient of the send, in sending order.
+    Private RecipientRowIndexes As New List(Of Integer)
 
     ''' <summary>
     ''' Builds a new, empty four-column table and binds the grid to it. Other code relies on the
@@ -111,6 +113,8 @@ Module ProgramCode
             Catch ex As Exception
                 ShowHourGlass(False)
                 Msg = MsgBoxAPI("Please enter a valid URL", MsgBoxStyle.Critical)
+            Finally
+                If txtReader IsNot Nothing Then txtReader.Close()
             End Try
         End If
         ResetStatusBarText()
@@ -647,6 +651,11 @@ PROC_ERR:
 
 PROC_ERR:
         FileClose()
+        ' The grid is bound again to the table, as after a load, so that it shows the contacts.
+        ContactsDataTable.EndLoadData()
+        grdContacts.DataSource = ContactsDataTable
+        ConfigureDataGrid()
+        grdContacts.ResumeLayout()
         ShowHourGlass(False)
         If Err.Number Then
             Select Case Err.Number
@@ -784,9 +793,10 @@ PROC_ERR:
             Loop
         End If
 
-' Success also falls through to this point. The guard is released, and the error box appears only
-' when Err is set.
+' Success also falls through to this point. The file is closed and the guard released, and the
+' error box appears only when Err is set.
 PROC_ERR:
+        FileClose(intFileNumber)
         m_blnAlreadyStarted = False
         Cursor.Current = Cursors.Default
         If Err.Number <> 0 Then Msg = MsgBoxAPI("An error occurred while processing your remove list." & vbCrLf & _
@@ -847,6 +857,7 @@ PROC_ERR:
                     System.Windows.Forms.Application.DoEvents()
                 End If
             Next y
+            If ThisListBox.Name = "lstAddresses" Then m_blnListDirty = True
             m_blnAlreadyStarted = False
         End If
     End Sub
@@ -1031,6 +1042,9 @@ PROC_ERR:
     End Function
 
     Sub RemoveMatchingContacts(ByVal FilterText As String)
+        ' Every address starts with "", so an empty text (a blank line of a remove list, a message
+        ' with no sender) removes nothing.
+        If FilterText = "" Then Exit Sub
         SetStatusBarText("Removing matching contacts...")
         Dim RowIndex As Integer
         Dim blnFound As Boolean
@@ -1203,17 +1217,19 @@ PROC_ERR:
     End Sub
 
     ''' <summary>
-    ''' Raised by m_MailManager, declared WithEvents. MessageNumber is 1-based, hence the "- 1" for
-    ''' the grid row. The bar's Maximum is reset on every call and the bar moves by one per message.
+    ''' Raised by m_MailManager, declared WithEvents. MessageNumber is 1-based, hence the "- 1" to
+    ''' find the recipient's grid row. The bar's Maximum is reset on every call and the bar moves by
+    ''' one per message.
     ''' </summary>
     Private Sub MessageSentHandler(ByVal EmailAddress As String, ByVal MessageNumber As Long, ByVal TotalMessageCount As Long) Handles m_MailManager.MessageSent
         Dim lngPercentDone As Long
 
         ' Display and update status here
         lngPercentDone = (MessageNumber / TotalMessageCount) * 100
-        grdContacts.Rows(MessageNumber - 1).Selected = True
-        If ((MessageNumber - 1) > grdContacts.DisplayedRowCount(False)) Then
-            grdContacts.FirstDisplayedScrollingRowIndex = MessageNumber - 1
+        Dim RowIndex As Integer = RecipientRowIndexes(MessageNumber - 1)
+        grdContacts.Rows(RowIndex).Selected = True
+        If (RowIndex > grdContacts.DisplayedRowCount(False)) Then
+            grdContacts.FirstDisplayedScrollingRowIndex = RowIndex
         End If
 
 
@@ -1269,11 +1285,12 @@ PROC_ERR:
         ShowHourGlass()
         LastRowIndex = grdContacts.RowCount
         Dim Recipient As Recipient
+        RecipientRowIndexes.Clear()
         ' The range stops at RowCount - 2 to leave out the new-row placeholder. Only rows that
         ' pass IsEmailAddress become recipients.
         For RowIndex = 0 To LastRowIndex - 2
             If CancelSend Then
-                Exit Sub
+                GoTo PROC_ERR
             End If
             Recipient = New Recipient
             row = grdContacts.Rows(RowIndex)
@@ -1287,13 +1304,14 @@ PROC_ERR:
                 End If
                 If Not String.IsNullOrEmpty(Recipient.EmailAddress) Then
                     Recipients.Add(Recipient)
+                    RecipientRowIndexes.Add(RowIndex)
                 End If
             End If
         Next
 
         If Recipients.Count = 0 Then
             Msg = MsgBoxAPI("No valid email addresses were found in the contacts list.", MsgBoxStyle.Information)
-            Exit Sub
+            GoTo PROC_ERR
         End If
 
         Subject = (frmMain.txtEmailSubject.Text)
@@ -1329,7 +1347,7 @@ PROC_ERR:
 
         Account.SMTPServer = GetSetting("CysaNo", "Settings", "SMTPServer", "")
         Account.UserName = GetSetting("CysaNo", "Settings", "SMTPUserName", "")
-        Account.Password = GetSetting("CysaNo", "Settings", "SMTPPassword", "")
+        Account.Password = UnprotectPassword(GetSetting("CysaNo", "Settings", "SMTPPassword", ""))
         Account.Sender = GetSetting("CysaNo", "Settings", "Sender", "")
         Account.Organization = GetSetting("CysaNo", "Settings", "Organization", "")
         Account.From = GetSetting("CysaNo", "Settings", "From", "")
@@ -1507,6 +1525,21 @@ PROC_ERR:
     ''' </summary>
     Function GetLoadDuplicatesSetting() As Integer
         Return GetSetting("CysaNo", "Settings", "Duplicates", 0)
+    End Function
+    ''' <summary>
+    ''' The SMTP password is stored encrypted for the current user (DPAPI), never as plain text.
+    ''' A value that does not decrypt, such as an empty one or one saved as plain text earlier, is
+    ''' read as it is.
+    ''' </summary>
+    Function ProtectPassword(ByVal Password As String) As String
+        Return Convert.ToBase64String(System.Security.Cryptography.ProtectedData.Protect(System.Text.Encoding.UTF8.GetBytes(Password), Nothing, System.Security.Cryptography.DataProtectionScope.CurrentUser))
+    End Function
+    Function UnprotectPassword(ByVal StoredPassword As String) As String
+        Try
+            Return System.Text.Encoding.UTF8.GetString(System.Security.Cryptography.ProtectedData.Unprotect(Convert.FromBase64String(StoredPassword), Nothing, System.Security.Cryptography.DataProtectionScope.CurrentUser))
+        Catch ex As Exception
+            Return StoredPassword
+        End Try
     End Function
     Sub DeleteUserKey()
         ' Removes only the value "Right" in the Dialogs section.

@@ -107,6 +107,8 @@ Partial Friend Class frmMain
 		' Advance by exactly the characters measured for this page, so the next page starts with
 		' the first character not yet drawn.
 		intPrintPointLast = intPrintPointLast + dblCharsFitted
+		AFont.Dispose()
+		PageStringFormat.Dispose()
 		If intPrintPointLast < ProgramCode.ContactListText.Length Then
 			e.HasMorePages = True
 			
@@ -319,7 +321,7 @@ Partial Friend Class frmMain
 	
     Public Sub mnuRemoveDuplicates_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuRemoveDuplicates.Click, mnuRemoveDuplicatesShortcut.Click
         ' The hourglass is turned off below for every branch, so each path leaves a normal cursor.
-        If grdContacts.RowCount > 1 Then
+        If grdContacts.RowCount > 2 Then
             ShowHourGlass(True)
             RemoveDuplicates()
         ElseIf grdContacts.RowCount = 2 Then
@@ -789,7 +791,7 @@ errTrap:
             Dim caption As String = Nothing
             Confirmation = MsgBoxAPI(msgText, msgType, caption)
             If Confirmation = MsgBoxResult.Yes Then
-                SaveList()
+                mnuSave_Click(mnuSave, New System.EventArgs())
             ElseIf Confirmation = MsgBoxResult.Cancel Then
                 Exit Sub
             End If

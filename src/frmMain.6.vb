@@ -189,8 +189,8 @@ FileNotFound:
         Dim strCharBuffer As String = ""
         Dim strEmailAddress As String
         Dim strName As String
-        Dim i As Short
-        Dim intParsedLines As Short
+        Dim i As Integer
+        Dim intParsedLines As Integer
         Dim strOrganization As String
         Dim strChar As String
 
@@ -402,7 +402,7 @@ FileNotFound:
         Dim strEmailAddress As String = ""
         Dim strName As String = ""
         Dim strOrganization As String = ""
-        Dim i As Short
+        Dim i As Integer
         Dim strContact As String
         Dim objCurrentRow As DataGridViewRow
         Dim intSelectedRowCount As Integer

@@ -23,12 +23,12 @@ Friend Class frmSendOptions
                 MsgBoxAPI("Please enter the number of seconds", MsgBoxStyle.Exclamation, Nothing)
                 txtNumSeconds.Focus()
                 Exit Sub
-            ElseIf Not IsNumeric(txtNumMessages.Text) Or txtNumMessages.Text.Contains(".") Then
+            ElseIf Not Integer.TryParse(txtNumMessages.Text, 0) Then
                 MsgBoxAPI("Please enter only whole numbers for the message count", MsgBoxStyle.Exclamation, Nothing)
                 txtNumMessages.Focus()
                 txtNumMessages.SelectAll()
                 Exit Sub
-            ElseIf Not IsNumeric(txtNumSeconds.Text) Or txtNumSeconds.Text.Contains(".") Then
+            ElseIf Not Integer.TryParse(txtNumSeconds.Text, 0) Then
                 MsgBoxAPI("Please enter only whole numbers for the seconds", MsgBoxStyle.Exclamation, Nothing)
                 txtNumSeconds.Focus()
                 txtNumSeconds.SelectAll()

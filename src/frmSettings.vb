@@ -74,7 +74,7 @@ Friend Class frmSettings
 		SaveSetting("CysaNo", "Settings", "Signature", txtSignature.Text)
 		SaveSetting("CysaNo", "Settings", "SMTPServer", txtSMTPServer.Text)
 		SaveSetting("CysaNo", "Settings", "SMTPUserName", txtUserName.Text)
-		SaveSetting("CysaNo", "Settings", "SMTPPassword", txtPassword.Text)
+		SaveSetting("CysaNo", "Settings", "SMTPPassword", ProtectPassword(txtPassword.Text))
 		SaveSetting("CysaNo", "Settings", "Sender", txtSender.Text)
 		SaveSetting("CysaNo", "Settings", "Organization", txtOrganization.Text)
 		SaveSetting("CysaNo", "Settings", "From", txtFrom.Text)
@@ -118,7 +118,7 @@ Friend Class frmSettings
 		'Gets and sets the SMTPServer
 		txtSMTPServer.Text = GetSetting("CysaNo", "Settings", "SMTPServer", "")
 		txtUserName.Text = GetSetting("CysaNo", "Settings", "SMTPUserName", "")
-		txtPassword.Text = GetSetting("CysaNo", "Settings", "SMTPPassword", "")
+		txtPassword.Text = UnprotectPassword(GetSetting("CysaNo", "Settings", "SMTPPassword", ""))
 		txtSender.Text = GetSetting("CysaNo", "Settings", "Sender", "")
 		txtOrganization.Text = GetSetting("CysaNo", "Settings", "Organization", "")
 		txtFrom.Text = GetSetting("CysaNo", "Settings", "From", "")

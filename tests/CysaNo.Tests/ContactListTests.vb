@@ -21,6 +21,19 @@ Public Class ContactListTests
                    Ui.NewList()
                    Main.mnuLastFileUsed_Click(Main.mnuLastFileUsed_1, EventArgs.Empty)
                    Assert.Equal(3, GetContactRowCount())
+                   ' A changed new list is saved under a name asked for, not over the list opened before.
+                   Dim NewPath As String = Ui.HomeFile("lists/new.txt")
+                   Ui.NewList("new@x.com")
+                   m_blnListDirty = True
+                   Ui.Answer(Sub() Main.mnuNew_Click(Main.mnuNew, EventArgs.Empty), DialogResult.Yes, Sub(Dialog) Ui.ChooseFile(Dialog, NewPath))
+                   Assert.Equal(ListText, File.ReadAllText(ListPath))
+                   Assert.Equal("new@x.com" & vbTab & vbTab & vbCrLf, File.ReadAllText(NewPath))
+                   ' A recent file that is gone is reported, and the list still shows what is added.
+                   File.Delete(NewPath)
+                   Ui.Answer(Sub() Main.mnuLastFileUsed_Click(Main.mnuLastFileUsed_0, EventArgs.Empty))
+                   Assert.Equal({"File not found at that location."}, Ui.Messages)
+                   AddContact("after@x.com")
+                   Assert.Equal({"after@x.com"}, Ui.Addresses())
                End Sub)
     End Sub
 
@@ -129,6 +142,13 @@ Public Class ContactListTests
                    Main.mnuPaste_Click(Main.mnuPaste, EventArgs.Empty)
                    Assert.Equal({"b@x.com" & vbTab & "Bea" & vbTab & "B", "d@x.com" & vbTab & "Di" & vbTab & "D"},
                                 Enumerable.Range(0, GetContactRowCount()).Select(Function(i) FormatContact(i)).OrderBy(Function(c) c))
+                   ' A paste longer than 32,767 characters.
+                   Clipboard.SetText(String.Join(vbCrLf, Enumerable.Range(1, 1200).Select(Function(i) "person" & i & "@example.com" & vbTab & "First" & i & vbTab & "Last" & i)))
+                   Ui.NewList()
+                   Main.ActiveControl = Main.grdContacts
+                   Main.mnuPaste_Click(Main.mnuPaste, EventArgs.Empty)
+                   Assert.Equal(1200, GetContactRowCount())
+                   Assert.Equal("person1200@example.com" & vbTab & "First1200" & vbTab & "Last1200", FormatContact(1199))
                End Sub)
     End Sub
 

@@ -100,6 +100,7 @@ Public Class MessageTests
                                            Settings.cmdCancel.PerformClick()
                                        End Sub)
                    Assert.Equal({"0", "1", "-1", "0"}, {"Duplicates", "AlwaysAddSignature", "Priority", "MailFormat"}.Select(Function(Name) GetSetting("CysaNo", "Settings", Name, "")))
+                   Assert.DoesNotContain("secret", GetSetting("CysaNo", "Settings", "SMTPPassword", ""))
                    SaveSetting("CysaNo", "Settings", "AlwaysAddSignature", "0")
                End Sub)
         Assert.Equal({"False", "True", "2", "1"}.Concat(Fields), Shown)

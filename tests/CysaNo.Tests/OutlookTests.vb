@@ -51,21 +51,44 @@ Public Class OutlookTests
     End Sub
 
     <Fact>
-    Public Sub SendersOfMessagesAskingForRemovalLeaveTheList()
+    Public Sub AddressesOfARemoveFileAndSendersAskingForRemovalLeaveTheList()
         Ui.Run(Sub()
-                   WriteStore()
-                   Ui.NewList("ann@x.com", "bob@y.org", "BOB@y.org", "dan@w.com", "eve@v.com")
+                   Dim RemoveFile As String = Ui.HomeFile("lists/removes.txt", "dan@w.com" & vbCrLf & vbCrLf & "eve@v.com" & vbTab & "Eve" & vbCrLf)
+                   Ui.NewList("ann@x.com", "dan@w.com", "eve@v.com")
                    Ui.Answer(Sub() Main.ProcessRemoveRequestsToolStripMenuItem.PerformClick(),
                              OnDialog:=Sub(Dialog)
                                            Dim Removes As frmRemoves = TryCast(Dialog, frmRemoves)
                                            If Removes Is Nothing Then
-                                               PickInbox(Dialog)
+                                               Ui.ChooseFile(Dialog, RemoveFile)
                                            Else
-                                               Removes.optRemoveFromOutlook.Checked = True
-                                               Removes.txtSubject.Text = "remove"
+                                               Removes.optRemoveFromFile.Checked = True
                                                Removes.cmdOK.PerformClick()
                                            End If
                                        End Sub)
+                   Assert.Equal({"ann@x.com"}, Ui.Addresses())
+                   ' The remove file is closed: no descriptor of this process points at it.
+                   Using Find As Process = Process.Start(New ProcessStartInfo("find", "/proc/" & Process.GetCurrentProcess().Id & "/fd/ -lname " & RemoveFile) With {.RedirectStandardOutput = True, .UseShellExecute = False})
+                       Assert.Equal("", Find.StandardOutput.ReadToEnd())
+                   End Using
+                   WriteStore()
+                   ' A message asking for removal from no sender removes no one.
+                   Dim NoSender As String = Ui.HomeFile("store/Inbox/7.eml", "From: " & vbCrLf & "Subject: remove" & vbCrLf & vbCrLf & "Body" & vbCrLf)
+                   Ui.NewList("ann@x.com", "bob@y.org", "BOB@y.org", "dan@w.com", "eve@v.com")
+                   Try
+                       Ui.Answer(Sub() Main.ProcessRemoveRequestsToolStripMenuItem.PerformClick(),
+                                 OnDialog:=Sub(Dialog)
+                                               Dim Removes As frmRemoves = TryCast(Dialog, frmRemoves)
+                                               If Removes Is Nothing Then
+                                                   PickInbox(Dialog)
+                                               Else
+                                                   Removes.optRemoveFromOutlook.Checked = True
+                                                   Removes.txtSubject.Text = "remove"
+                                                   Removes.cmdOK.PerformClick()
+                                               End If
+                                           End Sub)
+                   Finally
+                       File.Delete(NoSender)
+                   End Try
                    Assert.Equal({"ann@x.com", "dan@w.com", "eve@v.com"}, Ui.Addresses())
                    Assert.Equal("2 contacts removed.", Main.stbMain.Items(0).Text)
                End Sub)

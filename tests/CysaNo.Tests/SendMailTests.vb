@@ -82,8 +82,10 @@ Public Class SendMailTests
                                                    Dim Options As frmSendOptions = TryCast(Dialog, frmSendOptions)
                                                    If Options Is Nothing Then Exit Sub
                                                    Options.optSendWithDelay.Checked = True
-                                                   Options.txtNumMessages.Text = "two"
-                                                   Options.cmdOK.PerformClick()
+                                                   For Each Count As String In {"two", "1,000"}
+                                                       Options.txtNumMessages.Text = Count
+                                                       Options.cmdOK.PerformClick()
+                                                   Next
                                                    ' A while later, as a user would, the dialog is looked at and cancelled.
                                                    Dim Later As New Timer With {.Interval = 500}
                                                    AddHandler Later.Tick, Sub()
@@ -93,7 +95,7 @@ Public Class SendMailTests
                                                                           End Sub
                                                    Later.Start()
                                                End Sub)
-                           Assert.Equal({"Please enter only whole numbers for the message count"}, Ui.Messages)
+                           Assert.Equal({"Please enter only whole numbers for the message count", "Please enter only whole numbers for the message count"}, Ui.Messages)
                        Finally
                            MyProject.Forms.frmSendOptions = Nothing
                        End Try
