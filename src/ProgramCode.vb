@@ -98,7 +98,7 @@ Module ProgramCode
     Sub ExtractAddressesFromURL()
         Dim strURL As String
         Dim strBody As String
-        Dim txtReader As IO.StreamReader
+        Dim txtReader As IO.StreamReader = Nothing
         If frmExtractFromURL.ShowDialog() = Windows.Forms.DialogResult.OK Then
             Try
                 strURL = frmExtractFromURL.txtURL.Text
