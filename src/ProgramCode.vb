@@ -159,7 +159,7 @@ Module ProgramCode
 
     Sub ImportOutlookContacts()
         Dim olFolder As Outlook.MAPIFolder
-        Dim us As Integer
+        Dim intContactCount As Integer
         Dim o As Object
         Dim itm As Outlook.ContactItem
         Dim olItems As Outlook.Items
@@ -175,7 +175,7 @@ Module ProgramCode
         olFolder = m_OutlookNameSpace.GetDefaultFolder(Outlook.OlDefaultFolders.olFolderContacts)
         olItems = olFolder.Items
         blnSetFocusBack = False
-        us = 0
+        intContactCount = 0
         ShowHourGlass()
         CancelImport = False
         SetToolBarEnabled(False)
@@ -189,7 +189,7 @@ Module ProgramCode
                 o = olItems.GetNext()
                 If TypeOf o Is Outlook.ContactItem Then
                     itm = CType(o, Outlook.ContactItem)
-                    us = us + 1
+                    intContactCount = intContactCount + 1
                     AddContact(itm.Email1Address, itm.FirstName, itm.LastName)
                     ' Brings the main window to the front once, after the first item is added.
                     If Not blnSetFocusBack Then
@@ -198,7 +198,7 @@ Module ProgramCode
                     End If
                     ' Every 10 contacts the status is refreshed and messages are pumped, which
                     ' lets a cancel action set CancelImport.
-                    If us Mod 10 = 0 Then
+                    If intContactCount Mod 10 = 0 Then
                         ResetStatusBarText()
                         System.Windows.Forms.Application.DoEvents()
                         ShowHourGlass()
@@ -687,7 +687,7 @@ PROC_ERR:
         SetStatusBarText("")
         Dim strSubject As String
         CancelRemoveRequest = False
-        Dim us As Long
+        Dim lngMessageIndex As Long
         Dim olFolder As Outlook.MAPIFolder
         Dim itmMessage As Outlook.MailItem
         Dim objMessage As Object
@@ -708,11 +708,11 @@ PROC_ERR:
                 ' A message matches when its subject contains RemoveText, ignoring case. The
                 ' sender's address then removes every contact whose address starts with it. The
                 ' loop stops once the list is empty.
-                For us = olFolder.Items.Count To 1 Step -1
+                For lngMessageIndex = olFolder.Items.Count To 1 Step -1
                     If CancelRemoveRequest Or GetContactRowCount() = 0 Then
                         Exit For
                     End If
-                    objMessage = olFolder.Items(us)
+                    objMessage = olFolder.Items(lngMessageIndex)
                     If TypeOf objMessage Is Outlook.MailItem Then
                         itmMessage = CType(objMessage, Outlook.MailItem)
                         strSubject = itmMessage.Subject
@@ -722,7 +722,7 @@ PROC_ERR:
                                 RemoveMatchingContacts(itmMessage.SenderEmailAddress)
                             End If
                         End If
-                        If (us Mod 10 = 0) Then
+                        If (lngMessageIndex Mod 10 = 0) Then
                             ResetStatusBarText()
                             System.Windows.Forms.Application.DoEvents()
                             ShowHourGlass()
@@ -821,7 +821,7 @@ PROC_ERR:
 
     Sub DeleteItem(ByRef ThisListBox As System.Windows.Forms.ListBox)
         Dim y As Short
-        Dim iCount, us As Integer
+        Dim iCount, intSelectedCount As Integer
 
         If Not m_blnAlreadyStarted Then
             m_blnAlreadyStarted = True
@@ -830,15 +830,15 @@ PROC_ERR:
         End If
 
         iCount = ThisListBox.Items.Count
-        us = ThisListBox.SelectedItems.Count
+        intSelectedCount = ThisListBox.SelectedItems.Count
 
-        If us = 0 Then
+        If intSelectedCount = 0 Then
             m_blnAlreadyStarted = False
             Exit Sub
         End If
 
         ' When every item is selected, the list is cleared in a single call.
-        If us = ThisListBox.Items.Count Then
+        If intSelectedCount = ThisListBox.Items.Count Then
             ThisListBox.Items.Clear()
             If ThisListBox.Name = "lstAddresses" Then
                 m_blnListDirty = True
@@ -945,10 +945,10 @@ PROC_ERR:
     ''' "b@y&lt;TAB&gt;&lt;TAB&gt;".
     ''' </summary>
     Function GetContacts() As String
-        Dim lngNumAddresses As Integer
+        Dim intNumAddresses As Integer
         Dim Index As Integer
         Dim strFullName As String
-        lngNumAddresses = GetContactRowCount()
+        intNumAddresses = GetContactRowCount()
         Index = 0
         Dim strLine As String = ""
         Dim strText As String = ""
@@ -959,8 +959,8 @@ PROC_ERR:
         ' Finish any active editing
         grdContacts.EndEdit()
 
-        If lngNumAddresses > 0 Then
-            For Index = 0 To lngNumAddresses - 1
+        If intNumAddresses > 0 Then
+            For Index = 0 To intNumAddresses - 1
                 strFullName = FormatContact(Index)
                 strLine = strLine & strFullName & vbCrLf
                 ' The rows are collected in a small buffer that is added to the large result every
@@ -1032,10 +1032,10 @@ PROC_ERR:
         SaveMessage()
     End Sub
     Function GetClipBoardText() As String
-        Dim ddat As System.Windows.Forms.IDataObject = Clipboard.GetDataObject()
+        Dim objClipboardData As System.Windows.Forms.IDataObject = Clipboard.GetDataObject()
         ' Returns "" when the clipboard holds no text; an empty clipboard gives Nothing on Mono.
-        If ddat IsNot Nothing AndAlso ddat.GetDataPresent(DataFormats.Text) Then
-            GetClipBoardText = CType(ddat.GetData(DataFormats.Text), String)
+        If objClipboardData IsNot Nothing AndAlso objClipboardData.GetDataPresent(DataFormats.Text) Then
+            GetClipBoardText = CType(objClipboardData.GetData(DataFormats.Text), String)
         Else
             GetClipBoardText = ""
         End If
@@ -1261,7 +1261,7 @@ PROC_ERR:
         GetMergedMailMessage = strMail
     End Function
     Sub SendListMail()
-        Dim i, m_objMailFormat, Priority As Integer
+        Dim i, MailFormat, Priority As Integer
         Dim Subject, Body As String
         Dim ListBox As ListBox
         Dim AttachmentCount, RowIndex, LastRowIndex As Long
@@ -1320,10 +1320,10 @@ PROC_ERR:
             Subject = " "
         End If
         Priority = GetSetting("CysaNo", "Settings", "Priority", 0)
-        m_objMailFormat = GetSetting("CysaNo", "Settings", "MailFormat", 1)
+        MailFormat = GetSetting("CysaNo", "Settings", "MailFormat", 1)
         ' MailFormat 1 sends the editor's HTML, with the contentEditable attribute removed so the
         ' recipient does not get an editable document. Any other value sends the plain text only.
-        If m_objMailFormat = 1 Then
+        If MailFormat = 1 Then
             Body = frmMain.txtEmailBody.DocumentHtml
             Body = Body.Replace(" contentEditable=true", "")
         Else
@@ -1353,7 +1353,7 @@ PROC_ERR:
         Account.From = GetSetting("CysaNo", "Settings", "From", "")
         Account.ReplyTo = GetSetting("CysaNo", "Settings", "ReplyTo", "")
 
-        m_MailManager = New MailManager(objMessage, Recipients, Account, Priority, m_objMailFormat, _
+        m_MailManager = New MailManager(objMessage, Recipients, Account, Priority, MailFormat, _
                               m_blnSendWithDelay, m_iNumMessagesPerDelay, m_iNumSecondsPerDelay)
         SetStatusBarText("Sending mail...")
         System.Windows.Forms.Application.DoEvents()
@@ -1429,14 +1429,14 @@ PROC_ERR:
     ''' contacts.
     ''' </summary>
     Sub ResetStatusBarText()
-        Dim lngCount As Integer
-        lngCount = GetContactRowCount()
-        If lngCount = 0 Then
+        Dim intCount As Integer
+        intCount = GetContactRowCount()
+        If intCount = 0 Then
             SetStatusBarText("")
-        ElseIf lngCount = 1 Then
-            SetStatusBarText(lngCount & " Contact")
+        ElseIf intCount = 1 Then
+            SetStatusBarText(intCount & " Contact")
         Else
-            SetStatusBarText(lngCount & " Contacts")
+            SetStatusBarText(intCount & " Contacts")
         End If
     End Sub
 

@@ -179,8 +179,8 @@ FileNotFound:
     End Sub
 
     ''' <summary>
-    ''' Adds one contact per clipboard line. Each line is tab-separated: address, then optional name
-    ''' and organisation.
+    ''' Adds one contact per clipboard line. Each line is tab-separated: address, then optional first
+    ''' and last name.
     ''' </summary>
     Public Sub PasteContacts()
 
@@ -188,10 +188,10 @@ FileNotFound:
         Dim strContactDetail As String()
         Dim strCharBuffer As String = ""
         Dim strEmailAddress As String
-        Dim strName As String
+        Dim strFirstName As String
         Dim i As Integer
         Dim intParsedLines As Integer
-        Dim strOrganization As String
+        Dim strLastName As String
         Dim strChar As String
 
         ClipBoardText = GetClipBoardText()
@@ -201,8 +201,8 @@ FileNotFound:
         On Error Resume Next
 
         strEmailAddress = ""
-        strName = ""
-        strOrganization = ""
+        strFirstName = ""
+        strLastName = ""
 
         ' Drops every "mailto:" prefix so pasted links leave only the address.
         If ClipBoardText.Contains("mailto:") Then ClipBoardText = ClipBoardText.Replace("mailto:", "")
@@ -234,18 +234,18 @@ FileNotFound:
 
             strEmailAddress = strContactDetail(0)
             If strContactDetail.Length > 1 Then
-                strName = strContactDetail(1)
+                strFirstName = strContactDetail(1)
             Else
-                strName = ""
+                strFirstName = ""
             End If
 
             If strContactDetail.Length > 2 Then
-                strOrganization = strContactDetail(2)
+                strLastName = strContactDetail(2)
             Else
-                strOrganization = ""
+                strLastName = ""
             End If
 
-            AddContact(strEmailAddress, strName, strOrganization)
+            AddContact(strEmailAddress, strFirstName, strLastName)
 
             ' Every 10 lines the status is updated and pending messages are pumped so the window
             ' keeps repainting during a long paste.
@@ -379,7 +379,7 @@ FileNotFound:
 
     End Sub
 
-    Private Sub mnyContactPasteShortcut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuContactPasteShortcut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
         System.Windows.Forms.SendKeys.Send("^{V}")
 

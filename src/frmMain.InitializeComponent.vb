@@ -578,7 +578,7 @@ Partial Friend Class frmMain
         '
         'CreateOutlookDistributionListToolStripMenuItem
         '
-        Me.CreateOutlookDistributionListToolStripMenuItem.Image = My.Resources.SychronizeList
+        Me.CreateOutlookDistributionListToolStripMenuItem.Image = My.Resources.SynchronizeList
         Me.CreateOutlookDistributionListToolStripMenuItem.Name = "CreateOutlookDistributionListToolStripMenuItem"
         Me.CreateOutlookDistributionListToolStripMenuItem.Size = New System.Drawing.Size(245, 22)
         Me.CreateOutlookDistributionListToolStripMenuItem.Text = "Create Outlook Distribution List"
@@ -1066,7 +1066,7 @@ Partial Friend Class frmMain
         '
         'CreateOutlookDistributionListToolStripMenuItem1
         '
-        Me.CreateOutlookDistributionListToolStripMenuItem1.Image = My.Resources.SychronizeList
+        Me.CreateOutlookDistributionListToolStripMenuItem1.Image = My.Resources.SynchronizeList
         Me.CreateOutlookDistributionListToolStripMenuItem1.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.CreateOutlookDistributionListToolStripMenuItem1.Name = "CreateOutlookDistributionListToolStripMenuItem1"
         Me.CreateOutlookDistributionListToolStripMenuItem1.Size = New System.Drawing.Size(245, 22)

@@ -1,7 +1,6 @@
 Option Strict Off
 Option Explicit On
 
-Imports WINDOWS = System.Windows.Forms.SendKeys
 Imports VB = Microsoft.VisualBasic
 Imports VB6 = Microsoft.VisualBasic.Compatibility.VB6
 Imports ADODB
@@ -95,18 +94,18 @@ Partial Friend Class frmMain
 		Dim PageStringFormat As New System.Drawing.StringFormat(System.Drawing.StringFormatFlags.LineLimit)
 		
 		' Characters and lines that fit on this page
-		Dim dblCharsFitted As Integer, intLinesFitted As Integer
+		Dim intCharsFitted As Integer, intLinesFitted As Integer
 		
 		' Measure what fits on this page, starting after
 		' the last character printed on the previous page
-        e.Graphics.MeasureString(Mid(ProgramCode.ContactListText, 1 + intPrintPointLast), AFont, PageRectangle.Size, PageStringFormat, dblCharsFitted, intLinesFitted)
+        e.Graphics.MeasureString(Mid(ProgramCode.ContactListText, 1 + intPrintPointLast), AFont, PageRectangle.Size, PageStringFormat, intCharsFitted, intLinesFitted)
 		
         ' Print the text
         e.Graphics.DrawString(Mid(ProgramCode.ContactListText, 1 + intPrintPointLast), AFont, Brushes.Black, PageRectangle, PageStringFormat)
 		
 		' Advance by exactly the characters measured for this page, so the next page starts with
 		' the first character not yet drawn.
-		intPrintPointLast = intPrintPointLast + dblCharsFitted
+		intPrintPointLast = intPrintPointLast + intCharsFitted
 		AFont.Dispose()
 		PageStringFormat.Dispose()
 		If intPrintPointLast < ProgramCode.ContactListText.Length Then
@@ -594,7 +593,7 @@ Partial Friend Class frmMain
         Else
             ' Not grdContacts - let default processing do the work.
             ' ----------------------------------------------------
-            WINDOWS.Send("^{C}")
+            SendKeys.Send("^{C}")
         End If
 
         ShowHourGlass(False)
@@ -621,7 +620,7 @@ Partial Friend Class frmMain
             txtEmailBody.TextCut()
         Else
             ' Not grdContacts - let default processing do the work
-            WINDOWS.Send("^{X}")
+            SendKeys.Send("^{X}")
         End If
 
         ShowHourGlass(False)
@@ -863,7 +862,7 @@ errTrap:
         ElseIf ActiveControl Is txtEmailBody Then
             txtEmailBody.TextPaste()
         Else
-            WINDOWS.Send("^{V}")
+            SendKeys.Send("^{V}")
         End If
 
         ShowHourGlass(False)

@@ -44,11 +44,11 @@ Friend Class frmRemoves
     End Sub
 	
     Private Sub cmdOK_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdOK.Click
-        Dim lngCount As Integer
+        Dim intCount As Integer
 
         ' Counted before any removal so the difference afterwards is the number removed, e.g. 500
         ' before and 488 after reports "12 contacts removed."
-        lngCount = ProgramCode.GetContactRowCount
+        intCount = ProgramCode.GetContactRowCount
         If optRemoveFromFile.Checked Then
             SaveSetting("CysaNo", "MailingList", "RemoveFrom", "File")
             Me.Hide()
@@ -71,10 +71,10 @@ Friend Class frmRemoves
         ' Saved on both paths, so a subject typed while the file option is chosen is still
         ' remembered.
         SaveSetting("CysaNo", "MailingList", "MessageSubject", txtSubject.Text)
-        ProgramCode.SetStatusBarText((lngCount - ProgramCode.GetContactRowCount) & " contacts removed.")
+        ProgramCode.SetStatusBarText((intCount - ProgramCode.GetContactRowCount) & " contacts removed.")
 
         With frmMain.grdContacts
-            If .RowCount < lngCount Then
+            If .RowCount < intCount Then
                 m_blnListDirty = True
             End If
         End With

@@ -65,7 +65,7 @@ Friend Class frmSendOptions
         If m_blnPassedValidation Then Me.DialogResult = Windows.Forms.DialogResult.OK
     End Sub
 
-    Private Sub frmDeliveryOptions_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmSendOptions_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' A missing setting reads as "False", which selects no-delay. Only the delay branch loads
         ' the counts; otherwise the designer values 5 and 30 stay.

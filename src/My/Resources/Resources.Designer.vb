@@ -383,9 +383,9 @@ Namespace My.Resources
         '''<summary>
         '''  Looks up a localized resource of type System.Drawing.Bitmap.
         '''</summary>
-        Friend ReadOnly Property SychronizeList() As System.Drawing.Bitmap
+        Friend ReadOnly Property SynchronizeList() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject("SychronizeList", resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject("SynchronizeList", resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
