@@ -76,7 +76,7 @@ Public Class MailManager
     ''' </summary>
     Public Sub SendMessages()
         Dim MessageNumber As Long = 0
-        Dim strBcc As String = GetSetting("CysaNo", "Settings", "BccAddress", "")
+        Dim strBcc As String = GetSetting(AppName, REGFOLDER_SETTINGS, REGKEY_SETTINGS_BCC_ADDRESS, SETTING_BCC_ADDRESS_DEFAULT)
 
         Using Client As New Net.Mail.SmtpClient(m_Account.SMTPServer)
             If m_Account.UserName <> "" Then

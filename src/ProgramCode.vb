@@ -25,11 +25,11 @@ Module ProgramCode
         ContactsDataTable = New DataTable
         Dim columnEmailAddress, columnFirstName, columnLastName, columnID As DataColumn
 
-        columnID = New DataColumn("ID")
+        columnID = New DataColumn(COLUMN_ID)
         columnID.AutoIncrement = True
-        columnEmailAddress = New DataColumn("Email Address")
-        columnFirstName = New DataColumn("First Name")
-        columnLastName = New DataColumn("Last Name")
+        columnEmailAddress = New DataColumn(COLUMN_EMAIL_ADDRESS)
+        columnFirstName = New DataColumn(COLUMN_FIRST_NAME)
+        columnLastName = New DataColumn(COLUMN_LAST_NAME)
 
         ContactsDataTable.Columns.Add(columnID)
         ContactsDataTable.Columns.Add(columnEmailAddress)
@@ -45,13 +45,13 @@ Module ProgramCode
         grdContacts.Update()
     End Sub
     Sub ConfigureDataGrid()
-        grdContacts.Columns("ID").Visible = False
-        grdContacts.Columns("Email Address").AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
-        grdContacts.Columns("Email Address").FillWeight = 10
-        grdContacts.Columns("First Name").AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
-        grdContacts.Columns("First Name").FillWeight = 10
-        grdContacts.Columns("Last Name").AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
-        grdContacts.Columns("Last Name").FillWeight = 10
+        grdContacts.Columns(COLUMN_ID).Visible = False
+        grdContacts.Columns(COLUMN_EMAIL_ADDRESS).AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
+        grdContacts.Columns(COLUMN_EMAIL_ADDRESS).FillWeight = 10
+        grdContacts.Columns(COLUMN_FIRST_NAME).AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
+        grdContacts.Columns(COLUMN_FIRST_NAME).FillWeight = 10
+        grdContacts.Columns(COLUMN_LAST_NAME).AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
+        grdContacts.Columns(COLUMN_LAST_NAME).FillWeight = 10
     End Sub
 
     ''' <summary>
@@ -331,7 +331,7 @@ Module ProgramCode
         Dim strSignature As String
         Dim x As HtmlEditorControl
         ShowHourGlass()
-        strSignature = GetSetting("CysaNo", "Settings", "Signature", "")
+        strSignature = GetSetting(AppName, REGFOLDER_SETTINGS, "Signature", "")
         If Len(strSignature) > 0 Then
             x = frmMain.txtEmailBody
             ' The editor gets focus before SelectedHtml is set, so the signature is inserted at
@@ -366,7 +366,7 @@ PROC_ERR:
         System.Windows.Forms.Application.DoEvents()
         ShowHourGlass()
         ' now sort the list
-        ContactsDataTable.DefaultView.Sort = "Email Address"
+        ContactsDataTable.DefaultView.Sort = COLUMN_EMAIL_ADDRESS
         NumAddresses = GetContactRowCount()
         Console.WriteLine("NumAddresses: " & NumAddresses)
         If NumAddresses < 2 Then
@@ -423,14 +423,13 @@ PROC_ERR:
     End Sub
 
     ''' <summary>
-    ''' Style may be a MsgBoxStyle or its numeric value. Callers pass 16 (Critical), 48
-    ''' (Exclamation) and 35 (YesNoCancel with Question). Returns the button that was pressed.
+    ''' Style may be a MsgBoxStyle or its numeric value. Returns the button that was pressed.
     ''' </summary>
     Function MsgBoxAPI(ByRef Msg As String, Optional ByRef Style As Object = Nothing, Optional ByRef Title As Object = Nothing) As MsgBoxResult
 
         'Default arguments
         If IsNothing(Style) Then Style = MsgBoxStyle.OkOnly
-        If IsNothing(Title) Then Title = "PC iMail 2006"
+        If IsNothing(Title) Then Title = AppTitle
         MsgBoxAPI = MsgBox(Msg, CType(Style, MsgBoxStyle), Title)
 
     End Function
@@ -452,23 +451,23 @@ PROC_ERR:
 
         ' GetSetting and SaveSetting read and write under the current user's VB and VBA Program
         ' Settings registry key, so the last folder and file name are remembered between runs.
-        strPath = GetSetting("CysaNo", "Files", "LastPath", "")
-        strFileName = GetSetting("CysaNo", "Files", "LastFileName", "")
+        strPath = GetSetting(AppName, REGFOLDER_FILES, REGKEY_FILES_LAST_PATH, "")
+        strFileName = GetSetting(AppName, REGFOLDER_FILES, REGKEY_FILES_LAST_FILENAME, "")
         On Error GoTo PROC_ERR
         Select Case Mode
-            Case "Open Contacts"
+            Case FILE_OPEN_CONTACTS
                 objFileDialog = New System.Windows.Forms.OpenFileDialog
                 objFileDialog.FilterIndex = 1
-            Case "Open Message"
+            Case FILE_OPEN_MESSAGE
                 objFileDialog = New System.Windows.Forms.OpenFileDialog
                 objFileDialog.FilterIndex = 2
-            Case "Open Attachment"
+            Case FILE_OPEN_ATTACHMENT
                 objFileDialog = New System.Windows.Forms.OpenFileDialog
                 objFileDialog.FilterIndex = 3
-            Case "Save Contacts", "Save Contacts As"
+            Case FILE_SAVE_CONTACTS, FILE_SAVE_AS_CONTACTS
                 objFileDialog = New System.Windows.Forms.SaveFileDialog
                 objFileDialog.FilterIndex = 1
-            Case "Save Message", "Save Message As"
+            Case FILE_SAVE_MESSAGE, FILE_SAVE_AS_MESSAGE
                 objFileDialog = New System.Windows.Forms.SaveFileDialog
                 objFileDialog.FilterIndex = 2
             Case Else
@@ -490,8 +489,8 @@ PROC_ERR:
             ' "news.txt".
             strPath = GetPath(strFullPath)
             strFileName = Right$(strFullPath, Len(strFullPath) - Len(strPath))
-            SaveSetting("CysaNo", "Files", "LastPath", strPath)
-            SaveSetting("CysaNo", "Files", "LastFileName", strFileName)
+            SaveSetting(AppName, REGFOLDER_FILES, REGKEY_FILES_LAST_PATH, strPath)
+            SaveSetting(AppName, REGFOLDER_FILES, REGKEY_FILES_LAST_FILENAME, strFileName)
             GetFileLocation = strFullPath
             m_blnAlreadyStarted = False
             m_blnFileDialogCancelled = False
@@ -505,7 +504,7 @@ PROC_ERR:
         m_blnAlreadyStarted = False
     End Function
     Sub OpenMessage()
-        EmailMessagePath = GetFileLocation("Open Message")
+        EmailMessagePath = GetFileLocation(FILE_OPEN_MESSAGE)
         If EmailMessagePath = "" Then
             m_blnAlreadyStarted = False
             Exit Sub
@@ -524,7 +523,7 @@ PROC_ERR:
         If Err.Number Then
             Select Case Err.Number
                 Case 53
-                    Msg = MsgBoxAPI("File not found at that location.", 16)
+                    Msg = MsgBoxAPI("File not found at that location.", MsgBoxStyle.Critical)
                 Case Else
                     Msg = MsgBoxAPI("File could not be opened." & vbCrLf & vbCrLf & Err.Description, MsgBoxStyle.Critical, "File Open Error")
             End Select
@@ -563,7 +562,7 @@ PROC_ERR:
 
         If IsNothing(ListPath) Then
             ' No path was specified as an argument. Show File Open dialog
-            EmailListPath = GetFileLocation("Open Contacts")
+            EmailListPath = GetFileLocation(FILE_OPEN_CONTACTS)
         Else
             EmailListPath = ListPath
         End If
@@ -641,9 +640,9 @@ PROC_ERR:
         frmMain.txtFindAddress.Focus()
         AddToFileMenu(EmailListPath)
         If Registered Then
-            frmMain.Text = "PC iMail 2006 - " & EmailListPath
+            frmMain.Text = AppTitle & " - " & EmailListPath
         Else
-            frmMain.Text = "PC iMail 2006 (unregistered) - " & EmailListPath
+            frmMain.Text = AppTitle & " (unregistered) - " & EmailListPath
         End If
         Cursor.Current = Cursors.Default
         m_blnAlreadyStarted = False
@@ -660,7 +659,7 @@ PROC_ERR:
         If Err.Number Then
             Select Case Err.Number
                 Case 53
-                    Msg = MsgBoxAPI("File not found at that location.", 16)
+                    Msg = MsgBoxAPI("File not found at that location.", MsgBoxStyle.Critical)
                 Case Else
                     Msg = MsgBoxAPI("File could not be opened or contained too many addresses.", MsgBoxStyle.Critical, "File Open Error")
             End Select
@@ -673,7 +672,7 @@ PROC_ERR:
         ' Display a prompt if the Contacts list is blank
         If grdContacts.RowCount = 1 Then
             Msg = MsgBoxAPI("A mailing list needs to be open before addresses can be removed." & vbCrLf & _
-                            vbCrLf & "Would you like to open a mailing list now?", 35)
+                            vbCrLf & "Would you like to open a mailing list now?", MsgBoxStyle.Question + MsgBoxStyle.YesNoCancel)
             If Msg = MsgBoxResult.Yes Then
                 OpenList()
             Else
@@ -774,7 +773,7 @@ PROC_ERR:
         FileOpen(intFileNumber, RemoveFile, OpenMode.Input)
 
         If Err.Number <> 0 Then
-            Msg = MsgBoxAPI("File not found at that location.", 48)
+            Msg = MsgBoxAPI("File not found at that location.", MsgBoxStyle.Exclamation)
             Err.Clear()
         Else
             NumEmailAddresses = 0
@@ -887,9 +886,9 @@ PROC_ERR:
         ResetStatusBarText()
         AddToFileMenu(EmailListPath)
         If Registered Then
-            frmMain.Text = "PC iMail 2006 - " & EmailListPath
+            frmMain.Text = AppTitle & " - " & EmailListPath
         Else
-            frmMain.Text = "PC iMail 2006 (unregistered) - " & EmailListPath
+            frmMain.Text = AppTitle & " (unregistered) - " & EmailListPath
         End If
         m_blnListDirty = False
         m_blnListLoaded = True
@@ -904,7 +903,7 @@ PROC_ERR:
         m_blnAlreadyStarted = False
     End Sub
     Sub SaveListAs()
-        EmailListPath = GetFileLocation("Save Contacts As")
+        EmailListPath = GetFileLocation(FILE_SAVE_AS_CONTACTS)
         If EmailListPath = "" Then
             Exit Sub
         End If
@@ -920,15 +919,15 @@ PROC_ERR:
         strEmailAddress = ""
         strFirstName = ""
         strLastName = ""
-        If Not IsDBNull(grdContacts.Rows(RowIndex).Cells.Item("Email Address").FormattedValue) Then
-            strEmailAddress = grdContacts.Rows(RowIndex).Cells.Item("Email Address").FormattedValue
+        If Not IsDBNull(grdContacts.Rows(RowIndex).Cells.Item(COLUMN_EMAIL_ADDRESS).FormattedValue) Then
+            strEmailAddress = grdContacts.Rows(RowIndex).Cells.Item(COLUMN_EMAIL_ADDRESS).FormattedValue
         End If
-        If Not IsDBNull(grdContacts.Rows(RowIndex).Cells.Item("First Name").FormattedValue) Then
-            strFirstName = grdContacts.Rows(RowIndex).Cells.Item("First Name").FormattedValue
+        If Not IsDBNull(grdContacts.Rows(RowIndex).Cells.Item(COLUMN_FIRST_NAME).FormattedValue) Then
+            strFirstName = grdContacts.Rows(RowIndex).Cells.Item(COLUMN_FIRST_NAME).FormattedValue
         End If
 
-        If Not IsDBNull(grdContacts.Rows(RowIndex).Cells.Item("Last Name").FormattedValue) Then
-            strLastName = grdContacts.Rows(RowIndex).Cells.Item("Last Name").FormattedValue
+        If Not IsDBNull(grdContacts.Rows(RowIndex).Cells.Item(COLUMN_LAST_NAME).FormattedValue) Then
+            strLastName = grdContacts.Rows(RowIndex).Cells.Item(COLUMN_LAST_NAME).FormattedValue
         End If
 
         strTab = strEmailAddress & vbTab & strFirstName & vbTab & strLastName
@@ -1025,7 +1024,7 @@ PROC_ERR:
         m_blnAlreadyStarted = False
     End Sub
     Sub SaveMessageAs()
-        EmailMessagePath = GetFileLocation("Save Message As")
+        EmailMessagePath = GetFileLocation(FILE_SAVE_AS_MESSAGE)
         If EmailMessagePath = "" Then
             Exit Sub
         End If
@@ -1090,8 +1089,8 @@ PROC_ERR:
         ' The scan is over grid rows, not table rows, so the index it returns fits DeleteContact
         ' and the grid's current sort order.
         For RowIndex = 0 To LastRowIndex
-            If grdContacts.Rows(RowIndex).Cells("Email Address").FormattedValue <> String.Empty AndAlso _
-               grdContacts.Rows(RowIndex).Cells("Email Address").FormattedValue.ToString().ToLower().StartsWith(SearchText.ToLower()) Then
+            If grdContacts.Rows(RowIndex).Cells(COLUMN_EMAIL_ADDRESS).FormattedValue <> String.Empty AndAlso _
+               grdContacts.Rows(RowIndex).Cells(COLUMN_EMAIL_ADDRESS).FormattedValue.ToString().ToLower().StartsWith(SearchText.ToLower()) Then
                 FindContactRow = RowIndex
                 Exit For
             End If
@@ -1138,7 +1137,7 @@ PROC_ERR:
         ' Deletes from the bottom up so the indexes still to be visited do not shift. The grid is
         ' disabled so the user cannot edit or click rows while they are being removed.
         For RowIndex = LastRowIndex - 1 To 0 Step -1
-            strAddress = UCase(grdContacts.Rows(RowIndex).Cells("Email Address").FormattedValue)
+            strAddress = UCase(grdContacts.Rows(RowIndex).Cells(COLUMN_EMAIL_ADDRESS).FormattedValue)
             If InStr(strAddress, UCase(SearchText)) = 0 Then
                 DeleteContact(RowIndex)
             End If
@@ -1163,10 +1162,10 @@ PROC_ERR:
                 intCount = intCount + 1
             End If
         Next
-        SaveSetting("CysaNo", "Menus", "First", MenuCaption)
-        SaveSetting("CysaNo", "Menus", "Second", strFiles(0))
-        SaveSetting("CysaNo", "Menus", "Third", strFiles(1))
-        SaveSetting("CysaNo", "Menus", "Fourth", strFiles(2))
+        SaveSetting(AppName, REGFOLDER_MENUS, REGKEY_MENUS_FIRST, MenuCaption)
+        SaveSetting(AppName, REGFOLDER_MENUS, REGKEY_MENUS_SECOND, strFiles(0))
+        SaveSetting(AppName, REGFOLDER_MENUS, REGKEY_MENUS_THIRD, strFiles(1))
+        SaveSetting(AppName, REGFOLDER_MENUS, REGKEY_MENUS_FOURTH, strFiles(2))
         UpdateLastFilesUsedMenu()
     End Sub
     Sub DeleteMenus()
@@ -1177,10 +1176,10 @@ PROC_ERR:
         LastFileNames(1, 0) = "&2 "
         LastFileNames(2, 0) = "&3 "
         LastFileNames(3, 0) = "&4 "
-        LastFileNames(0, 1) = GetSetting("CysaNo", "Menus", "First", "")
-        LastFileNames(1, 1) = GetSetting("CysaNo", "Menus", "Second", "")
-        LastFileNames(2, 1) = GetSetting("CysaNo", "Menus", "Third", "")
-        LastFileNames(3, 1) = GetSetting("CysaNo", "Menus", "Fourth", "")
+        LastFileNames(0, 1) = GetSetting(AppName, REGFOLDER_MENUS, REGKEY_MENUS_FIRST, "")
+        LastFileNames(1, 1) = GetSetting(AppName, REGFOLDER_MENUS, REGKEY_MENUS_SECOND, "")
+        LastFileNames(2, 1) = GetSetting(AppName, REGFOLDER_MENUS, REGKEY_MENUS_THIRD, "")
+        LastFileNames(3, 1) = GetSetting(AppName, REGFOLDER_MENUS, REGKEY_MENUS_FOURTH, "")
         ' "&n " gives each entry an access key. Slots whose stored name is empty are left as they
         ' were, and the separator is shown only when a first entry exists.
         If LastFileNames(0, 1) <> "" Then
@@ -1248,15 +1247,15 @@ PROC_ERR:
         Dim strMail As String
         Dim strDefaultMergeValue As String
         strMail = Message
-        strMail = strMail.Replace("[EmailAddress]", EmailAddress)
-        strMail = strMail.Replace("[FirstName]", FirstName)
-        strMail = strMail.Replace("[LastName]", LastName)
+        strMail = strMail.Replace(MERGE_EMAIL, EmailAddress)
+        strMail = strMail.Replace(MERGE_FIRST_NAME, FirstName)
+        strMail = strMail.Replace(MERGE_LAST_NAME, LastName)
         If FirstName = "" And LastName = "" Then
             ' Display Sir/Madam value
-            strDefaultMergeValue = GetSetting("CysaNo", "Settings", "DefaultMergeValue", "Sir/Madam")
-            strMail = strMail.Replace("[FullName]", strDefaultMergeValue)
+            strDefaultMergeValue = GetSetting(AppName, REGFOLDER_SETTINGS, REGKEY_SETTINGS_MERGE_DEFAULT, SETTING_MERGE_DEFAULT)
+            strMail = strMail.Replace(MERGE_FULL_NAME, strDefaultMergeValue)
         Else
-            strMail = strMail.Replace("[FullName]", FirstName & " " & LastName)
+            strMail = strMail.Replace(MERGE_FULL_NAME, FirstName & " " & LastName)
         End If
         GetMergedMailMessage = strMail
     End Function
@@ -1294,13 +1293,13 @@ PROC_ERR:
             End If
             Recipient = New Recipient
             row = grdContacts.Rows(RowIndex)
-            If Not IsDBNull(row.Cells("Email Address").FormattedValue) And IsEmailAddress(row.Cells("Email Address").FormattedValue) Then
-                Recipient.EmailAddress = row.Cells("Email Address").FormattedValue
-                If Not IsDBNull(Recipient.FirstName = row.Cells("First Name").FormattedValue) Then
-                    Recipient.FirstName = row.Cells("First Name").FormattedValue
+            If Not IsDBNull(row.Cells(COLUMN_EMAIL_ADDRESS).FormattedValue) And IsEmailAddress(row.Cells(COLUMN_EMAIL_ADDRESS).FormattedValue) Then
+                Recipient.EmailAddress = row.Cells(COLUMN_EMAIL_ADDRESS).FormattedValue
+                If Not IsDBNull(Recipient.FirstName = row.Cells(COLUMN_FIRST_NAME).FormattedValue) Then
+                    Recipient.FirstName = row.Cells(COLUMN_FIRST_NAME).FormattedValue
                 End If
-                If Not IsDBNull(Recipient.LastName = row.Cells("Last Name").FormattedValue) Then
-                    Recipient.LastName = row.Cells("Last Name").FormattedValue
+                If Not IsDBNull(Recipient.LastName = row.Cells(COLUMN_LAST_NAME).FormattedValue) Then
+                    Recipient.LastName = row.Cells(COLUMN_LAST_NAME).FormattedValue
                 End If
                 If Not String.IsNullOrEmpty(Recipient.EmailAddress) Then
                     Recipients.Add(Recipient)
@@ -1319,11 +1318,11 @@ PROC_ERR:
         If Len(Subject) = 0 Then
             Subject = " "
         End If
-        Priority = GetSetting("CysaNo", "Settings", "Priority", 0)
-        MailFormat = GetSetting("CysaNo", "Settings", "MailFormat", 1)
+        Priority = GetSetting(AppName, REGFOLDER_SETTINGS, REGKEY_SETTINGS_MAIL_PRIORITY, SETTING_MAIL_PRIORITY_NORMAL)
+        MailFormat = GetSetting(AppName, REGFOLDER_SETTINGS, REGKEY_SETTINGS_MAIL_FORMAT, SETTING_MAIL_FORMAT_HTML)
         ' MailFormat 1 sends the editor's HTML, with the contentEditable attribute removed so the
         ' recipient does not get an editable document. Any other value sends the plain text only.
-        If MailFormat = 1 Then
+        If MailFormat = SETTING_MAIL_FORMAT_HTML Then
             Body = frmMain.txtEmailBody.DocumentHtml
             Body = Body.Replace(" contentEditable=true", "")
         Else
@@ -1345,13 +1344,13 @@ PROC_ERR:
 
         objMessage.Attachments = Attachments
 
-        Account.SMTPServer = GetSetting("CysaNo", "Settings", "SMTPServer", "")
-        Account.UserName = GetSetting("CysaNo", "Settings", "SMTPUserName", "")
-        Account.Password = UnprotectPassword(GetSetting("CysaNo", "Settings", "SMTPPassword", ""))
-        Account.Sender = GetSetting("CysaNo", "Settings", "Sender", "")
-        Account.Organization = GetSetting("CysaNo", "Settings", "Organization", "")
-        Account.From = GetSetting("CysaNo", "Settings", "From", "")
-        Account.ReplyTo = GetSetting("CysaNo", "Settings", "ReplyTo", "")
+        Account.SMTPServer = GetSetting(AppName, REGFOLDER_SETTINGS, REGKEY_SETTINGS_SMTP_SERVER, "")
+        Account.UserName = GetSetting(AppName, REGFOLDER_SETTINGS, REGKEY_SETTINGS_SMTP_USER, "")
+        Account.Password = UnprotectPassword(GetSetting(AppName, REGFOLDER_SETTINGS, REGKEY_SETTINGS_SMTP_PASSWORD, ""))
+        Account.Sender = GetSetting(AppName, REGFOLDER_SETTINGS, REGKEY_SETTINGS_SENDER, "")
+        Account.Organization = GetSetting(AppName, REGFOLDER_SETTINGS, REGKEY_SETTINGS_ORGANIZATION, "")
+        Account.From = GetSetting(AppName, REGFOLDER_SETTINGS, REGKEY_SETTINGS_FROM, "")
+        Account.ReplyTo = GetSetting(AppName, REGFOLDER_SETTINGS, REGKEY_SETTINGS_REPLY_TO, "")
 
         m_MailManager = New MailManager(objMessage, Recipients, Account, Priority, MailFormat, _
                               m_blnSendWithDelay, m_iNumMessagesPerDelay, m_iNumSecondsPerDelay)
@@ -1518,13 +1517,13 @@ PROC_ERR:
     End Sub
 
     Function GetAlwaysAddSignatureSetting() As Integer
-        Return GetSetting("CysaNo", "Settings", "AlwaysAddSignature", 0)
+        Return GetSetting(AppName, REGFOLDER_SETTINGS, "AlwaysAddSignature", 0)
     End Function
     ''' <summary>
     ''' A non-zero value means duplicates are removed after each load or import.
     ''' </summary>
     Function GetLoadDuplicatesSetting() As Integer
-        Return GetSetting("CysaNo", "Settings", "Duplicates", 0)
+        Return GetSetting(AppName, REGFOLDER_SETTINGS, REGKEY_SETTINGS_DUPLICATES, 0)
     End Function
     ''' <summary>
     ''' The SMTP password is stored encrypted for the current user (DPAPI), never as plain text.

@@ -7,11 +7,11 @@ Friend Class frmAbout
     Private Sub frmAbout_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         If Registered Then
             lblRegisteredTo.Text = "Registered to: " & RegisteredUser
-            lblApp.Text = "PC iMail 2006"
+            lblApp.Text = AppTitle
             cmdRegister.Visible = False
         Else
             lblRegisteredTo.Text = "This copy is not registered."
-            lblApp.Text = "PC iMail 2006 (unregistered)"
+            lblApp.Text = AppTitle & " (unregistered)"
         End If
     End Sub
 

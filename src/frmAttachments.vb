@@ -28,7 +28,7 @@ Friend Class frmAttachments
         Dim Index As Integer
         Dim lbItem As String
 		
-        lbItem = GetFileLocation("Open Attachment", "Browse for attachment")
+        lbItem = GetFileLocation(FILE_OPEN_ATTACHMENT, "Browse for attachment")
         If lbItem <> "" Then
             ' FindStringExact ignores case, so paths differing only in letter case count as the
             ' same attachment.
@@ -36,7 +36,7 @@ Friend Class frmAttachments
             If Index = System.Windows.Forms.ListBox.NoMatches Then
                 lstAttachments.Items.Add(lbItem)
             Else
-                Msg = MsgBoxAPI("This file has already been attached.", 64, Nothing)
+                Msg = MsgBoxAPI("This file has already been attached.", MsgBoxStyle.Information, Nothing)
             End If
         End If
 		

@@ -67,7 +67,7 @@ Partial Friend Class frmMain
 
         ' With no SMTP server saved, the settings dialog is opened on the mail tab. Sending still
         ' goes on after it closes.
-        If GetSetting("CysaNo", "Settings", "SMTPServer", "") = "" Then
+        If GetSetting(AppName, REGFOLDER_SETTINGS, REGKEY_SETTINGS_SMTP_SERVER, "") = "" Then
             Msg = MsgBoxAPI("Email account settings appear to be incomplete.", vbInformation)
             frmSettings.SelectMailTab()
             frmSettings.ShowDialog()
@@ -128,9 +128,9 @@ Partial Friend Class frmMain
         If GetAlwaysAddSignatureSetting() = 1 Then InsertSignature()
 
         If Registered Then
-            Me.Text = "PC iMail 2006"
+            Me.Text = AppTitle
         Else
-            Me.Text = "PC iMail 2006 (unregistered)"
+            Me.Text = AppTitle & " (unregistered)"
         End If
 
         ' Both flags are cleared last so the signature inserted above does not count as an unsaved
@@ -310,28 +310,28 @@ FileNotFound:
     Private Sub mnuMergeFirstName_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
         Handles mnuMergeFirstName.Click
 
-        AddMergeField("[FirstName]")
+        AddMergeField(MERGE_FIRST_NAME)
 
     End Sub
 
     Private Sub mnuMergeLastName_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
         Handles mnuMergeLastName.Click
 
-        AddMergeField("[LastName]")
+        AddMergeField(MERGE_LAST_NAME)
 
     End Sub
 
     Private Sub mnuMergeFullName_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
         Handles mnuMergeFullName.Click
 
-        AddMergeField("[FullName]")
+        AddMergeField(MERGE_FULL_NAME)
 
     End Sub
 
     Private Sub mnuMergeEmail_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
         Handles mnuMergeEmail.Click
 
-        AddMergeField("[EmailAddress]")
+        AddMergeField(MERGE_EMAIL)
 
     End Sub
 

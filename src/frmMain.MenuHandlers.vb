@@ -44,8 +44,8 @@ Partial Friend Class frmMain
 		Dim FontString As String
 		Dim AFontSizeString As String
 		Dim AFont As System.Drawing.Font
-        FontString = GetSetting("CysaNo", "Settings", "AFont", "Arial")
-		AFontSizeString = GetSetting("CysaNo", "Settings", "AFontSize", "8")
+        FontString = GetSetting(AppName, REGFOLDER_SETTINGS, REGKEY_SETTINGS_FONT_ADDRESSES, SETTING_FONT_DEFAULT)
+		AFontSizeString = GetSetting(AppName, REGFOLDER_SETTINGS, REGKEY_SETTINGS_FONT_ADDRESSES_SIZE, SETTING_FONT_DEFAULT_SIZE)
 		' Font name and size come from the registry, defaulting to Arial 8. CSng fails if the
 		' stored size is not numeric.
 		AFont = New System.Drawing.Font(FontString, CSng(AFontSizeString))
@@ -310,9 +310,9 @@ Partial Friend Class frmMain
 		
 		' Mono's help index call does nothing, so on Unix the help file itself is opened.
 		If Environment.OSVersion.Platform = PlatformID.Unix Then
-			System.Windows.Forms.Help.ShowHelp(Me, "CysaNo.chm")
+			System.Windows.Forms.Help.ShowHelp(Me, HELP_FILE_NAME)
 		Else
-			System.Windows.Forms.Help.ShowHelpIndex(Me, "CysaNo.chm")
+			System.Windows.Forms.Help.ShowHelpIndex(Me, HELP_FILE_NAME)
 		End If
 		ResetStatusBarText()
 		
@@ -379,11 +379,11 @@ Partial Friend Class frmMain
         MAIN()
 
         If Registered Then
-            Me.Text = "PC iMail 2006"
+            Me.Text = AppTitle
             mnuRegSeparator.Visible = False
             mnuRegister.Visible = False
         Else
-            Me.Text = "PC iMail 2006 (unregistered)"
+            Me.Text = AppTitle & " (unregistered)"
         End If
 
 
@@ -394,7 +394,7 @@ Partial Friend Class frmMain
         ' ----------------
         ' (saved coordinates are in twips)
 
-        Dim WindowState As String = GetSetting("CysaNo", "Dialogs", "Main", "0")
+        Dim WindowState As String = GetSetting(AppName, REGFOLDER_DIALOGS, REGKEY_DIALOGS_MAIN, "0")
 
         ' The saved state is the enum's number stored as text, so it is compared as a string.
         Select Case WindowState
@@ -404,14 +404,14 @@ Partial Friend Class frmMain
 
             Case Else
                 ' Set the width of the contacts panel
-                Me.pnlContacts.Width = CInt(CSng(GetSetting("CysaNo", "Dialogs", "ListW", "260")))
+                Me.pnlContacts.Width = CInt(CSng(GetSetting(AppName, REGFOLDER_DIALOGS, REGKEY_DIALOGS_LIST_WIDTH, "260")))
 
                 ' Saved bounds are in twips and are converted to pixels before use. A missing
                 ' entry reads as 0.
-                Dim Left As Integer = GetSetting("CysaNo", "Dialogs", "MainL", "0")
-                Dim Top As Integer = GetSetting("CysaNo", "Dialogs", "MainT", "0")
-                Dim Width As Integer = GetSetting("CysaNo", "Dialogs", "MainW", "0")
-                Dim Height As Integer = GetSetting("CysaNo", "Dialogs", "MainH", "0")
+                Dim Left As Integer = GetSetting(AppName, REGFOLDER_DIALOGS, REGKEY_DIALOGS_MAIN_LEFT, "0")
+                Dim Top As Integer = GetSetting(AppName, REGFOLDER_DIALOGS, REGKEY_DIALOGS_MAIN_TOP, "0")
+                Dim Width As Integer = GetSetting(AppName, REGFOLDER_DIALOGS, REGKEY_DIALOGS_MAIN_WIDTH, "0")
+                Dim Height As Integer = GetSetting(AppName, REGFOLDER_DIALOGS, REGKEY_DIALOGS_MAIN_HEIGHT, "0")
 
                 ' A width of 0 means no bounds were saved, so the form is centred instead.
                 If Width > 0 Then
@@ -458,7 +458,7 @@ Partial Friend Class frmMain
         SetStatusBarText("")
 
         If m_blnListDirty Then
-            Globals.Confirmation = MsgBoxAPI("Save contact list changes?", MsgBoxStyle.Question + MsgBoxStyle.YesNoCancel, vbNullString)
+            Globals.Confirmation = MsgBoxAPI(MSG_SAVE_CONTACT_CHANGES, MsgBoxStyle.Question + MsgBoxStyle.YesNoCancel, vbNullString)
             If Globals.Confirmation = MsgBoxResult.Yes Then
                 mnuSave_Click(mnuSave, New System.EventArgs())
 
@@ -486,10 +486,10 @@ Partial Friend Class frmMain
         Select Case WindowState
 
             Case FormWindowState.Maximized
-                SaveSetting("CysaNo", "Dialogs", "Main", CStr(System.Windows.Forms.FormWindowState.Maximized))
+                SaveSetting(AppName, REGFOLDER_DIALOGS, REGKEY_DIALOGS_MAIN, CStr(System.Windows.Forms.FormWindowState.Maximized))
 
             Case FormWindowState.Normal
-                SaveSetting("CysaNo", "Dialogs", "Main", CStr(System.Windows.Forms.FormWindowState.Normal))
+                SaveSetting(AppName, REGFOLDER_DIALOGS, REGKEY_DIALOGS_MAIN, CStr(System.Windows.Forms.FormWindowState.Normal))
 
                 ' Bounds are saved in twips to match what frmMain_Load reads back.
                 Left = VB6.PixelsToTwipsX(Me.Left)
@@ -497,24 +497,24 @@ Partial Friend Class frmMain
                 Height = VB6.PixelsToTwipsY(Me.Height)
                 Width = VB6.PixelsToTwipsX(Me.Width)
 
-                SaveSetting("CysaNo", "Dialogs", "MainL", CStr(Left))
-                SaveSetting("CysaNo", "Dialogs", "MainT", CStr(Top))
-                SaveSetting("CysaNo", "Dialogs", "MainH", CStr(Height))
-                SaveSetting("CysaNo", "Dialogs", "MainW", CStr(Width))
+                SaveSetting(AppName, REGFOLDER_DIALOGS, REGKEY_DIALOGS_MAIN_LEFT, CStr(Left))
+                SaveSetting(AppName, REGFOLDER_DIALOGS, REGKEY_DIALOGS_MAIN_TOP, CStr(Top))
+                SaveSetting(AppName, REGFOLDER_DIALOGS, REGKEY_DIALOGS_MAIN_HEIGHT, CStr(Height))
+                SaveSetting(AppName, REGFOLDER_DIALOGS, REGKEY_DIALOGS_MAIN_WIDTH, CStr(Width))
 
                 ' List width
                 Width = pnlContacts.Width
-                SaveSetting("CysaNo", "Dialogs", "ListW", CStr(Width))
+                SaveSetting(AppName, REGFOLDER_DIALOGS, REGKEY_DIALOGS_LIST_WIDTH, CStr(Width))
 
         End Select
 
         ' Paths on drive A: or B: are forgotten so the next start does not point at those drives.
-        If UCase(VB.Left(GetSetting("CysaNo", "Files", "LastPath", ""), 1)) = "A" Then
-            SaveSetting("CysaNo", "Files", "LastPath", "")
-            SaveSetting("CysaNo", "Files", "LastFileName", "")
-        ElseIf UCase(VB.Left(GetSetting("CysaNo", "Files", "LastPath", ""), 1)) = "B" Then
-            SaveSetting("CysaNo", "Files", "LastPath", "")
-            SaveSetting("CysaNo", "Files", "LastFileName", "")
+        If UCase(VB.Left(GetSetting(AppName, REGFOLDER_FILES, REGKEY_FILES_LAST_PATH, ""), 1)) = "A" Then
+            SaveSetting(AppName, REGFOLDER_FILES, REGKEY_FILES_LAST_PATH, "")
+            SaveSetting(AppName, REGFOLDER_FILES, REGKEY_FILES_LAST_FILENAME, "")
+        ElseIf UCase(VB.Left(GetSetting(AppName, REGFOLDER_FILES, REGKEY_FILES_LAST_PATH, ""), 1)) = "B" Then
+            SaveSetting(AppName, REGFOLDER_FILES, REGKEY_FILES_LAST_PATH, "")
+            SaveSetting(AppName, REGFOLDER_FILES, REGKEY_FILES_LAST_FILENAME, "")
         End If
 
         SetStatusBarText("Closing mail session...")
@@ -709,7 +709,7 @@ Partial Friend Class frmMain
 	
     Public Sub mnuHelpContents_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuHelpContents.Click, tssbHelp.ButtonClick, tbbHelp.Click
 		
-		System.Windows.Forms.Help.ShowHelp(Me, "CysaNo.chm")
+		System.Windows.Forms.Help.ShowHelp(Me, HELP_FILE_NAME)
 		ResetStatusBarText()
 		
 	End Sub
@@ -749,7 +749,7 @@ Partial Friend Class frmMain
         Dim msgType As MsgBoxStyle
         Dim caption As String
         If m_blnListDirty Then
-            msgText = "Save contact list changes?"
+            msgText = MSG_SAVE_CONTACT_CHANGES
             msgType = MsgBoxStyle.Question + MsgBoxStyle.YesNoCancel
             caption = Nothing
             Confirmation = MsgBoxAPI(msgText, msgType, caption)
@@ -785,7 +785,7 @@ errTrap:
     Public Sub mnuNew_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuNew.Click, NewToolStripButton.Click
 
         If m_blnListDirty Then
-            Dim msgText As String = "Save contact list changes?"
+            Dim msgText As String = MSG_SAVE_CONTACT_CHANGES
             Dim msgType As MsgBoxStyle = MsgBoxStyle.Question + MsgBoxStyle.YesNoCancel
             Dim caption As String = Nothing
             Confirmation = MsgBoxAPI(msgText, msgType, caption)
@@ -804,13 +804,13 @@ errTrap:
         ConfigureDataGrid()
         txtFindAddress.Text = ""
         ' Clearing the remembered file means the next start opens no list.
-        SaveSetting("CysaNo", "Files", "LastPath", "")
-        SaveSetting("CysaNo", "Files", "LastFileName", "")
+        SaveSetting(AppName, REGFOLDER_FILES, REGKEY_FILES_LAST_PATH, "")
+        SaveSetting(AppName, REGFOLDER_FILES, REGKEY_FILES_LAST_FILENAME, "")
 
         If Registered Then
-            Me.Text = "PC iMail 2006"
+            Me.Text = AppTitle
         Else
-            Me.Text = "PC iMail 2006 (unregistered)"
+            Me.Text = AppTitle & " (unregistered)"
         End If
 
         ' The empty list counts as neither changed nor loaded, so the next Save asks for a file

@@ -50,17 +50,17 @@ Friend Class frmRemoves
         ' before and 488 after reports "12 contacts removed."
         intCount = ProgramCode.GetContactRowCount
         If optRemoveFromFile.Checked Then
-            SaveSetting("CysaNo", "MailingList", "RemoveFrom", "File")
+            SaveSetting(AppName, "MailingList", "RemoveFrom", "File")
             Me.Hide()
             ProgramCode.SetTopMost(False)
             ProgramCode.RemoveFromFile()
         Else
-            SaveSetting("CysaNo", "MailingList", "RemoveFrom", "Outlook")
+            SaveSetting(AppName, "MailingList", "RemoveFrom", "Outlook")
 
             ' Checked before hiding, so on an empty subject the dialog stays open with focus on
             ' the box; the Outlook choice is already saved by then.
             If String.IsNullOrEmpty(Me.txtSubject.Text) Then
-                Msg = ProgramCode.MsgBoxAPI("Please enter words to search for in each message's Subject.", 65, Nothing)
+                Msg = ProgramCode.MsgBoxAPI("Please enter words to search for in each message's Subject.", MsgBoxStyle.OkCancel + MsgBoxStyle.Information, Nothing)
                 Me.txtSubject.Focus()
                 Exit Sub
             End If
@@ -70,7 +70,7 @@ Friend Class frmRemoves
         End If
         ' Saved on both paths, so a subject typed while the file option is chosen is still
         ' remembered.
-        SaveSetting("CysaNo", "MailingList", "MessageSubject", txtSubject.Text)
+        SaveSetting(AppName, "MailingList", "MessageSubject", txtSubject.Text)
         ProgramCode.SetStatusBarText((intCount - ProgramCode.GetContactRowCount) & " contacts removed.")
 
         With frmMain.grdContacts
@@ -91,14 +91,14 @@ Friend Class frmRemoves
 
         ' A missing setting defaults to the file option; any stored value other than "File"
         ' selects Outlook.
-        If GetSetting("CysaNo", "MailingList", "RemoveFrom", "File") = "File" Then
+        If GetSetting(AppName, "MailingList", "RemoveFrom", "File") = "File" Then
             optRemoveFromFile.Checked = True
         Else
             optRemoveFromOutlook.Checked = True
         End If
         ' This replaces the designer's "Unsubscribe" text, with "Remove" as the default when
         ' nothing is saved.
-        txtSubject.Text = GetSetting("CysaNo", "MailingList", "MessageSubject", "Remove")
+        txtSubject.Text = GetSetting(AppName, "MailingList", "MessageSubject", "Remove")
     End Sub
 
     Private Sub frmRemoves_Closed(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Closed

@@ -10,7 +10,7 @@ Friend Class frmSendOptions
     Private Sub cmdOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOK.Click
 
         If optSendNoDelay.Checked Then
-            SaveSetting("CysaNo", "Settings", "SendWithDelay", "False")
+            SaveSetting(AppName, REGFOLDER_SETTINGS, REGKEY_SETTINGS_SEND_WITH_DELAY, "False")
             m_blnSendWithDelay = False
             m_blnPassedValidation = True
         Else
@@ -46,9 +46,9 @@ Friend Class frmSendOptions
             Else
 
                 'saves these variables
-                SaveSetting("CysaNo", "Settings", "SendWithDelay", "True")
-                SaveSetting("CysaNo", "Settings", "SendNumMessages", txtNumMessages.Text)
-                SaveSetting("CysaNo", "Settings", "SendNumSeconds", txtNumSeconds.Text)
+                SaveSetting(AppName, REGFOLDER_SETTINGS, REGKEY_SETTINGS_SEND_WITH_DELAY, "True")
+                SaveSetting(AppName, REGFOLDER_SETTINGS, REGKEY_SETTINGS_SEND_NUM_MESSAGES, txtNumMessages.Text)
+                SaveSetting(AppName, REGFOLDER_SETTINGS, REGKEY_SETTINGS_SEND_NUM_SECONDS, txtNumSeconds.Text)
 
                 ' The in-memory values are set together with the saved settings, so the current
                 ' session uses them without reading the settings back.
@@ -69,14 +69,14 @@ Friend Class frmSendOptions
 
         ' A missing setting reads as "False", which selects no-delay. Only the delay branch loads
         ' the counts; otherwise the designer values 5 and 30 stay.
-        If GetSetting("CysaNo", "Settings", "SendWithDelay", "False") = "False" Then
+        If GetSetting(AppName, REGFOLDER_SETTINGS, REGKEY_SETTINGS_SEND_WITH_DELAY, "False") = "False" Then
             'they don't want to send with delay
             optSendNoDelay.Checked = True
         Else
             'they DO want to send with delay . . .
             optSendWithDelay.Checked = True
-            txtNumMessages.Text = CStr(GetSetting("CysaNo", "Settings", "SendNumMessages", "5"))
-            txtNumSeconds.Text = CStr(GetSetting("CysaNo", "Settings", "SendNumSeconds", "60"))
+            txtNumMessages.Text = CStr(GetSetting(AppName, REGFOLDER_SETTINGS, REGKEY_SETTINGS_SEND_NUM_MESSAGES, "5"))
+            txtNumSeconds.Text = CStr(GetSetting(AppName, REGFOLDER_SETTINGS, REGKEY_SETTINGS_SEND_NUM_SECONDS, "60"))
         End If
 
     End Sub

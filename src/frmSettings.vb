@@ -49,38 +49,38 @@ Friend Class frmSettings
 		
 		Dim lMailFormat As Integer
 		
-		SaveSetting("CysaNo", "Settings", "Duplicates", CStr(chkLoadDuplicates.CheckState))
-		SaveSetting("CysaNo", "Settings", "AlwaysAddSignature", CStr(chkAddSignature.CheckState))
+		SaveSetting(AppName, REGFOLDER_SETTINGS, REGKEY_SETTINGS_DUPLICATES, CStr(chkLoadDuplicates.CheckState))
+		SaveSetting(AppName, REGFOLDER_SETTINGS, "AlwaysAddSignature", CStr(chkAddSignature.CheckState))
 		If GetAlwaysAddSignatureSetting = 1 Then
 			Call InsertSignature()
 		End If
 		
 		lSendPriority = cboSendPriority.SelectedIndex
 		If lSendPriority = 0 Then
-			SaveSetting("CysaNo", "Settings", "Priority", CStr(1))
+			SaveSetting(AppName, REGFOLDER_SETTINGS, REGKEY_SETTINGS_MAIL_PRIORITY, CStr(SETTING_MAIL_PRIORITY_HIGH))
 		ElseIf lSendPriority = 1 Then 
-			SaveSetting("CysaNo", "Settings", "Priority", CStr(0))
+			SaveSetting(AppName, REGFOLDER_SETTINGS, REGKEY_SETTINGS_MAIL_PRIORITY, CStr(SETTING_MAIL_PRIORITY_NORMAL))
 		Else
-			SaveSetting("CysaNo", "Settings", "Priority", CStr(- 1))
+			SaveSetting(AppName, REGFOLDER_SETTINGS, REGKEY_SETTINGS_MAIL_PRIORITY, CStr(SETTING_MAIL_PRIORITY_LOW))
 		End If
 		
 		lMailFormat = cboMessageFormats.SelectedIndex
 		If lMailFormat = 0 Then
-			SaveSetting("CysaNo", "Settings", "MailFormat", CStr(1))
+			SaveSetting(AppName, REGFOLDER_SETTINGS, REGKEY_SETTINGS_MAIL_FORMAT, CStr(SETTING_MAIL_FORMAT_HTML))
 		Else
-			SaveSetting("CysaNo", "Settings", "MailFormat", CStr(0))
+			SaveSetting(AppName, REGFOLDER_SETTINGS, REGKEY_SETTINGS_MAIL_FORMAT, CStr(SETTING_MAIL_FORMAT_TEXT))
 		End If
 		
-		SaveSetting("CysaNo", "Settings", "Signature", txtSignature.Text)
-		SaveSetting("CysaNo", "Settings", "SMTPServer", txtSMTPServer.Text)
-		SaveSetting("CysaNo", "Settings", "SMTPUserName", txtUserName.Text)
-		SaveSetting("CysaNo", "Settings", "SMTPPassword", ProtectPassword(txtPassword.Text))
-		SaveSetting("CysaNo", "Settings", "Sender", txtSender.Text)
-		SaveSetting("CysaNo", "Settings", "Organization", txtOrganization.Text)
-		SaveSetting("CysaNo", "Settings", "From", txtFrom.Text)
-		SaveSetting("CysaNo", "Settings", "ReplyTo", txtReplyTo.Text)
-		SaveSetting("CysaNo", "Settings", "BccAddress", txtBcc.Text)
-		SaveSetting("CysaNo", "Settings", "DefaultMergeValue", txtDefaultMergeValue.Text)
+		SaveSetting(AppName, REGFOLDER_SETTINGS, "Signature", txtSignature.Text)
+		SaveSetting(AppName, REGFOLDER_SETTINGS, REGKEY_SETTINGS_SMTP_SERVER, txtSMTPServer.Text)
+		SaveSetting(AppName, REGFOLDER_SETTINGS, REGKEY_SETTINGS_SMTP_USER, txtUserName.Text)
+		SaveSetting(AppName, REGFOLDER_SETTINGS, REGKEY_SETTINGS_SMTP_PASSWORD, ProtectPassword(txtPassword.Text))
+		SaveSetting(AppName, REGFOLDER_SETTINGS, REGKEY_SETTINGS_SENDER, txtSender.Text)
+		SaveSetting(AppName, REGFOLDER_SETTINGS, REGKEY_SETTINGS_ORGANIZATION, txtOrganization.Text)
+		SaveSetting(AppName, REGFOLDER_SETTINGS, REGKEY_SETTINGS_FROM, txtFrom.Text)
+		SaveSetting(AppName, REGFOLDER_SETTINGS, REGKEY_SETTINGS_REPLY_TO, txtReplyTo.Text)
+		SaveSetting(AppName, REGFOLDER_SETTINGS, REGKEY_SETTINGS_BCC_ADDRESS, txtBcc.Text)
+		SaveSetting(AppName, REGFOLDER_SETTINGS, REGKEY_SETTINGS_MERGE_DEFAULT, txtDefaultMergeValue.Text)
 		
 		Me.Close()
 	End Sub
@@ -91,40 +91,40 @@ Friend Class frmSettings
 		Dim lPriority As Integer
 		
 		Dim lMailFormat As Integer
-		sDuplicates = GetSetting("CysaNo", "Settings", "Duplicates", CStr(1))
-		Dim sSignature As String = GetSetting("CysaNo", "Settings", "Signature", "")
+		sDuplicates = GetSetting(AppName, REGFOLDER_SETTINGS, REGKEY_SETTINGS_DUPLICATES, CStr(1))
+		Dim sSignature As String = GetSetting(AppName, REGFOLDER_SETTINGS, "Signature", "")
 		Dim sAlwaysSignature As String
-		sAlwaysSignature = GetSetting("CysaNo", "Settings", "AlwaysAddSignature", CStr(0))
+		sAlwaysSignature = GetSetting(AppName, REGFOLDER_SETTINGS, "AlwaysAddSignature", CStr(0))
 		chkLoadDuplicates.CheckState = CStr(sDuplicates)
 		txtSignature.Text = sSignature
 		chkAddSignature.CheckState = sAlwaysSignature
 		'Gets and sets the send priority..
-		lPriority = CInt(Val(GetSetting("CysaNo", "Settings", "Priority", "1")))
-		If lPriority = 1 Then
+		lPriority = CInt(Val(GetSetting(AppName, REGFOLDER_SETTINGS, REGKEY_SETTINGS_MAIL_PRIORITY, CStr(SETTING_MAIL_PRIORITY_HIGH))))
+		If lPriority = SETTING_MAIL_PRIORITY_HIGH Then
 			cboSendPriority.SelectedIndex = 0
-		ElseIf lPriority = 0 Then  
+		ElseIf lPriority = SETTING_MAIL_PRIORITY_NORMAL Then  
 			cboSendPriority.SelectedIndex = 1
 		Else
 			cboSendPriority.SelectedIndex = 2
 		End If
 		'Gets and the sends the mail format to the combobox..
-		lMailFormat = CInt(Val(GetSetting("CysaNo", "Settings", "MailFormat", CStr(1))))
-		If lMailFormat = 1 Then
+		lMailFormat = CInt(Val(GetSetting(AppName, REGFOLDER_SETTINGS, REGKEY_SETTINGS_MAIL_FORMAT, CStr(SETTING_MAIL_FORMAT_HTML))))
+		If lMailFormat = SETTING_MAIL_FORMAT_HTML Then
 			cboMessageFormats.SelectedIndex = 0
 		Else
 			cboMessageFormats.SelectedIndex = 1
 		End If
 		
 		'Gets and sets the SMTPServer
-		txtSMTPServer.Text = GetSetting("CysaNo", "Settings", "SMTPServer", "")
-		txtUserName.Text = GetSetting("CysaNo", "Settings", "SMTPUserName", "")
-		txtPassword.Text = UnprotectPassword(GetSetting("CysaNo", "Settings", "SMTPPassword", ""))
-		txtSender.Text = GetSetting("CysaNo", "Settings", "Sender", "")
-		txtOrganization.Text = GetSetting("CysaNo", "Settings", "Organization", "")
-		txtFrom.Text = GetSetting("CysaNo", "Settings", "From", "")
-		txtReplyTo.Text = GetSetting("CysaNo", "Settings", "ReplyTo", "")
-		txtBcc.Text = GetSetting("CysaNo", "Settings", "BccAddress", "")
-		Dim sDefaultMergeValue As String = GetSetting("CysaNo", "Settings", "DefaultMergeValue", "Sir/Madam")
+		txtSMTPServer.Text = GetSetting(AppName, REGFOLDER_SETTINGS, REGKEY_SETTINGS_SMTP_SERVER, "")
+		txtUserName.Text = GetSetting(AppName, REGFOLDER_SETTINGS, REGKEY_SETTINGS_SMTP_USER, "")
+		txtPassword.Text = UnprotectPassword(GetSetting(AppName, REGFOLDER_SETTINGS, REGKEY_SETTINGS_SMTP_PASSWORD, ""))
+		txtSender.Text = GetSetting(AppName, REGFOLDER_SETTINGS, REGKEY_SETTINGS_SENDER, "")
+		txtOrganization.Text = GetSetting(AppName, REGFOLDER_SETTINGS, REGKEY_SETTINGS_ORGANIZATION, "")
+		txtFrom.Text = GetSetting(AppName, REGFOLDER_SETTINGS, REGKEY_SETTINGS_FROM, "")
+		txtReplyTo.Text = GetSetting(AppName, REGFOLDER_SETTINGS, REGKEY_SETTINGS_REPLY_TO, "")
+		txtBcc.Text = GetSetting(AppName, REGFOLDER_SETTINGS, REGKEY_SETTINGS_BCC_ADDRESS, SETTING_BCC_ADDRESS_DEFAULT)
+		Dim sDefaultMergeValue As String = GetSetting(AppName, REGFOLDER_SETTINGS, REGKEY_SETTINGS_MERGE_DEFAULT, SETTING_MERGE_DEFAULT)
 		txtDefaultMergeValue.Text = sDefaultMergeValue
 	End Sub
 	Public Sub SelectMailTab()
