@@ -76,16 +76,14 @@ Module ProgramCode
 
     ''' <summary>
     ''' The pattern accepts letters, digits, "_", "-" and "." on both sides of the "@", with a final
-    ''' 2 to 5 letter label. With no matches the array is empty and nothing is added. The array is
-    ''' only used for its length, which equals m.Count.
+    ''' 2 to 5 letter label. With no matches nothing is added.
     ''' </summary>
     Sub ExtractAddressesFromText(ByRef AddressText As String)
         ShowHourGlass()
         SetToolBarEnabled(False)
         Dim m As MatchCollection = Regex.Matches(AddressText, "([a-zA-Z0-9_\-\.]+)@([a-zA-Z0-9_\-\.]+)\.([a-zA-Z]{2,5})")
         Dim i As Integer
-        Dim strAddresses(m.Count - 1) As String
-        For i = 0 To strAddresses.Length - 1
+        For i = 0 To m.Count - 1
             AddContact(m(i).Value)
         Next i
         ' Duplicates are removed after import only when the Duplicates setting is non-zero.
@@ -329,16 +327,13 @@ Module ProgramCode
     Sub InsertSignature()
         On Error GoTo PROC_ERR
         Dim strSignature As String
-        Dim x As HtmlEditorControl
         ShowHourGlass()
         strSignature = GetSetting(AppName, REGFOLDER_SETTINGS, "Signature", "")
         If Len(strSignature) > 0 Then
-            x = frmMain.txtEmailBody
             ' The editor gets focus before SelectedHtml is set, so the signature is inserted at
             ' its caret. When no signature is stored, nothing is inserted.
-            x.Focus()
-            x.SelectedHtml = "<br>" & strSignature
-            x = Nothing
+            frmMain.txtEmailBody.Focus()
+            frmMain.txtEmailBody.SelectedHtml = "<br>" & strSignature
         End If
         ShowHourGlass(False)
         Exit Sub
@@ -915,7 +910,7 @@ PROC_ERR:
     ''' This is the layout OpenList reads back.
     ''' </summary>
     Function FormatContact(ByVal RowIndex As Integer) As String
-        Dim strTab, strEmailAddress, strFirstName, strLastName As String
+        Dim strEmailAddress, strFirstName, strLastName As String
         strEmailAddress = ""
         strFirstName = ""
         strLastName = ""
@@ -930,8 +925,7 @@ PROC_ERR:
             strLastName = grdContacts.Rows(RowIndex).Cells.Item(COLUMN_LAST_NAME).FormattedValue
         End If
 
-        strTab = strEmailAddress & vbTab & strFirstName & vbTab & strLastName
-        FormatContact = strTab
+        FormatContact = strEmailAddress & vbTab & strFirstName & vbTab & strLastName
     End Function
     Function FormatFullName(ByVal FirstName As String, ByVal LastName As String) As String
         FormatFullName = FirstName & " " & LastName
@@ -946,22 +940,16 @@ PROC_ERR:
     Function GetContacts() As String
         Dim intNumAddresses As Integer
         Dim Index As Integer
-        Dim strFullName As String
         intNumAddresses = GetContactRowCount()
         Index = 0
         Dim strLine As String = ""
         Dim strText As String = ""
-        Dim strEmailAddress, strFirstName, strLastName As String
-        strEmailAddress = ""
-        strFirstName = ""
-        strLastName = ""
         ' Finish any active editing
         grdContacts.EndEdit()
 
         If intNumAddresses > 0 Then
             For Index = 0 To intNumAddresses - 1
-                strFullName = FormatContact(Index)
-                strLine = strLine & strFullName & vbCrLf
+                strLine = strLine & FormatContact(Index) & vbCrLf
                 ' The rows are collected in a small buffer that is added to the large result every
                 ' 100 rows, to cut down on copying of the long string.
                 If Index Mod 100 = 0 Then
@@ -1047,7 +1035,6 @@ PROC_ERR:
         SetStatusBarText("Removing matching contacts...")
         Dim RowIndex As Integer
         Dim blnFound As Boolean
-        Dim lngRowCount As Long = grdContacts.RowCount
         Do
             RowIndex = FindContactRow(FilterText)
             If RowIndex > -1 Then
@@ -1221,10 +1208,6 @@ PROC_ERR:
     ''' one per message.
     ''' </summary>
     Private Sub MessageSentHandler(ByVal EmailAddress As String, ByVal MessageNumber As Long, ByVal TotalMessageCount As Long) Handles m_MailManager.MessageSent
-        Dim lngPercentDone As Long
-
-        ' Display and update status here
-        lngPercentDone = (MessageNumber / TotalMessageCount) * 100
         Dim RowIndex As Integer = RecipientRowIndexes(MessageNumber - 1)
         grdContacts.Rows(RowIndex).Selected = True
         If (RowIndex > grdContacts.DisplayedRowCount(False)) Then
@@ -1313,7 +1296,7 @@ PROC_ERR:
             GoTo PROC_ERR
         End If
 
-        Subject = (frmMain.txtEmailSubject.Text)
+        Subject = frmMain.txtEmailSubject.Text
         ' An empty subject is replaced with a single space.
         If Len(Subject) = 0 Then
             Subject = " "
@@ -1408,12 +1391,11 @@ PROC_ERR:
         End If
     End Function
     Sub GoToWebSite(ByRef URL As String)
-        Dim t_Site As System.Diagnostics.Process
         ' Mono hands a URL to no browser, so on Unix the desktop's xdg-open is asked to open it.
         If Environment.OSVersion.Platform = PlatformID.Unix Then
-            t_Site = System.Diagnostics.Process.Start("xdg-open", URL)
+            System.Diagnostics.Process.Start("xdg-open", URL)
         Else
-            t_Site = System.Diagnostics.Process.Start(URL)
+            System.Diagnostics.Process.Start(URL)
         End If
 
     End Sub
@@ -1456,14 +1438,12 @@ PROC_ERR:
         Return False
     End Function
     Sub GetAddressesFromText(ByVal strText As String)
-        Dim grdContactsCurrent As DataGridView
         Dim intIndex As Integer
         Dim intAtCharPos As Integer
         Dim intLength As Integer
         Dim strOneChar As String
         Dim strValue As String
 
-        grdContactsCurrent = frmMain.grdContacts
         Do
             System.Windows.Forms.Application.DoEvents()
             intLength = Len(strText)

@@ -67,10 +67,7 @@ Friend Class frmAttachments
 	End Sub
 	
 	Private Sub lstAttachments_KeyUp(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs)
-        Dim KeyCode As Short = eventArgs.KeyCode
-        Dim Shift As Short = eventArgs.KeyData \ &H10000
-
-        If KeyCode = System.Windows.Forms.Keys.Delete Then
+        If eventArgs.KeyCode = System.Windows.Forms.Keys.Delete Then
             DeleteItem(Me.lstAttachments)
         End If
 

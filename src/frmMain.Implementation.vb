@@ -22,10 +22,9 @@ Partial Friend Class frmMain
 
         ElseIf TypeOf Me.ActiveControl Is TextBox Then
 
-            Dim CurrentTextBox As TextBox = CType(Me.ActiveControl, TextBox)
-            CurrentTextBox.SelectAll()
+            CType(Me.ActiveControl, TextBox).SelectAll()
 
-        ElseIf TypeOf Me.ActiveControl Is HTMLEditorControl Then
+        ElseIf TypeOf Me.ActiveControl Is HtmlEditorControl Then
 
             txtEmailBody.TextSelectAll()
 
@@ -399,12 +398,7 @@ FileNotFound:
 
         Dim ClipBoardBuffer As String = ""
         Dim ClipBoardText As String ' String that holds the clipboard text.
-        Dim strEmailAddress As String = ""
-        Dim strName As String = ""
-        Dim strOrganization As String = ""
         Dim i As Integer
-        Dim strContact As String
-        Dim objCurrentRow As DataGridViewRow
         Dim intSelectedRowCount As Integer
 
         ClipBoardText = ""
@@ -412,15 +406,12 @@ FileNotFound:
 
         If intSelectedRowCount > 0 Then
             For x As Integer = 0 To intSelectedRowCount - 1
-                objCurrentRow = grdContacts.SelectedRows(x)
                 i += 1
 
                 SetStatusBarText("Copying selected contact (" & i & ")")
                 System.Windows.Forms.Application.DoEvents()
 
-                strContact = FormatContact(objCurrentRow.Index)
-
-                ClipBoardBuffer = ClipBoardBuffer & strContact & vbNewLine
+                ClipBoardBuffer = ClipBoardBuffer & FormatContact(grdContacts.SelectedRows(x).Index) & vbNewLine
 
                 ' Rows gather in a small buffer that is flushed into the main text every 100
                 ' contacts. This keeps most appends short instead of always copying the whole

@@ -178,10 +178,7 @@ Partial Friend Class frmMain
 
     Private Sub frmMain_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
 		
-		Dim KeyCode As Short = eventArgs.KeyCode
-		Dim ThisTextBox As System.Windows.Forms.TextBox
-		
-		Select Case KeyCode
+		Select Case eventArgs.KeyCode
 			Case System.Windows.Forms.Keys.Delete
 			Case System.Windows.Forms.Keys.C
 				' Ctrl+C, Ctrl+X and Ctrl+V go to the menu handlers only when the grid has focus.
@@ -208,8 +205,7 @@ Partial Friend Class frmMain
 					' Ctrl+A is handled for these two named controls only, and the cast requires
 					' both to be TextBoxes.
 					If ActiveControl.Name = "txtEmailSubject" OrElse ActiveControl.Name = "txtFindAddress" Then
-						ThisTextBox = CType(ActiveControl, System.Windows.Forms.TextBox)
-						ThisTextBox.SelectAll()
+						CType(ActiveControl, System.Windows.Forms.TextBox).SelectAll()
 					ElseIf ActiveControl.Name = "grdContacts" Then 
 						mnuSelectAll_Click(mnuSelectAll, New System.EventArgs())
 					End If
@@ -324,15 +320,9 @@ Partial Friend Class frmMain
             ShowHourGlass(True)
             RemoveDuplicates()
         ElseIf grdContacts.RowCount = 2 Then
-            Dim msgText As String = "There are no duplicate addresses."
-            Dim msgType As MsgBoxStyle = MsgBoxStyle.Information
-            Dim caption As String = Nothing
-            Msg = MsgBoxAPI(msgText, msgType, caption)
+            Msg = MsgBoxAPI("There are no duplicate addresses.", MsgBoxStyle.Information)
         ElseIf grdContacts.RowCount = 1 Then
-            Dim msgText As String = "There are no contacts loaded."
-            Dim msgType As MsgBoxStyle = MsgBoxStyle.Information
-            Dim caption As String = Nothing
-            Msg = MsgBoxAPI(msgText, msgType, caption)
+            Msg = MsgBoxAPI("There are no contacts loaded.", MsgBoxStyle.Information)
         End If
         ShowHourGlass(False)
         ResetStatusBarText()
@@ -452,9 +442,6 @@ Partial Friend Class frmMain
 
     Private Sub frmMain_Closing(ByVal eventSender As System.Object, ByVal eventArgs As System.ComponentModel.CancelEventArgs) Handles Me.Closing
 
-        ' Cancel holds a Boolean as Short. True becomes -1, and any nonzero value is True again
-        ' when written back.
-        Dim Cancel As Short = eventArgs.Cancel
         SetStatusBarText("")
 
         If m_blnListDirty Then
@@ -465,16 +452,15 @@ Partial Friend Class frmMain
                 ' If the Save dialog was cancelled, closing is stopped so the unsaved list is not
                 ' lost. Answering No closes without saving.
                 If m_blnFileDialogCancelled Then
-                    Cancel = True
+                    eventArgs.Cancel = True
                     m_blnFileDialogCancelled = False
                     ResetStatusBarText()
                 End If
             ElseIf Globals.Confirmation = MsgBoxResult.Cancel Then
-                Cancel = True
+                eventArgs.Cancel = True
                 ResetStatusBarText()
             End If
         End If
-        eventArgs.Cancel = Cancel
     End Sub
 
     Private Sub frmMain_Closed(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Closed
@@ -672,10 +658,7 @@ Partial Friend Class frmMain
             frmFilter.ShowDialog()
             m_blnListDirty = True
         Else
-            Dim msgText As String = "No contacts are loaded." & vbCrLf & vbCrLf & "Would you like to open a contact list now?"
-            Dim msgType As MsgBoxStyle = MsgBoxStyle.Question + MsgBoxStyle.YesNoCancel
-            Dim caption As String = Nothing
-            Msg = MsgBoxAPI(msgText, msgType, caption)
+            Msg = MsgBoxAPI("No contacts are loaded." & vbCrLf & vbCrLf & "Would you like to open a contact list now?", MsgBoxStyle.Question + MsgBoxStyle.YesNoCancel)
             If Msg = MsgBoxResult.Yes Then
                 mnuOpen_Click(mnuOpen, New System.EventArgs())
             End If
@@ -694,10 +677,7 @@ Partial Friend Class frmMain
             ' The list is marked changed whether or not the dialog altered anything.
             m_blnListDirty = True
         Else
-            Dim msgText As String = "No email addresses are loaded." & vbCrLf & vbCrLf & "Would you like to open a contact list now?"
-            Dim msgType As MsgBoxStyle = MsgBoxStyle.Question + MsgBoxStyle.YesNoCancel
-            Dim caption As String = Nothing
-            Msg = MsgBoxAPI(msgText, msgType, caption)
+            Msg = MsgBoxAPI("No email addresses are loaded." & vbCrLf & vbCrLf & "Would you like to open a contact list now?", MsgBoxStyle.Question + MsgBoxStyle.YesNoCancel)
             If Msg = MsgBoxResult.Yes Then
                 mnuOpen_Click(mnuOpen, New System.EventArgs())
             End If
@@ -745,14 +725,8 @@ Partial Friend Class frmMain
         ' --------------------------------
         SelectedFile = Microsoft.VisualBasic.Right(SelectedFile, Len(SelectedFile) - 3)
 
-        Dim msgText As String
-        Dim msgType As MsgBoxStyle
-        Dim caption As String
         If m_blnListDirty Then
-            msgText = MSG_SAVE_CONTACT_CHANGES
-            msgType = MsgBoxStyle.Question + MsgBoxStyle.YesNoCancel
-            caption = Nothing
-            Confirmation = MsgBoxAPI(msgText, msgType, caption)
+            Confirmation = MsgBoxAPI(MSG_SAVE_CONTACT_CHANGES, MsgBoxStyle.Question + MsgBoxStyle.YesNoCancel)
             If Confirmation = MsgBoxResult.Yes Then
                 mnuSave_Click(mnuSave, New System.EventArgs())
                 ' A cancelled Save dialog aborts the switch so the unsaved list stays open.
@@ -776,19 +750,13 @@ Partial Friend Class frmMain
 ' Any error after On Error, including one from OpenList, is reported as a missing file.
 errTrap:
         ResetStatusBarText()
-        msgText = "Cannot find " & SelectedFile
-        msgType = MsgBoxStyle.Critical
-        caption = Nothing
-        Msg = MsgBoxAPI(msgText, msgType, caption)
+        Msg = MsgBoxAPI("Cannot find " & SelectedFile, MsgBoxStyle.Critical)
     End Sub
 	
     Public Sub mnuNew_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuNew.Click, NewToolStripButton.Click
 
         If m_blnListDirty Then
-            Dim msgText As String = MSG_SAVE_CONTACT_CHANGES
-            Dim msgType As MsgBoxStyle = MsgBoxStyle.Question + MsgBoxStyle.YesNoCancel
-            Dim caption As String = Nothing
-            Confirmation = MsgBoxAPI(msgText, msgType, caption)
+            Confirmation = MsgBoxAPI(MSG_SAVE_CONTACT_CHANGES, MsgBoxStyle.Question + MsgBoxStyle.YesNoCancel)
             If Confirmation = MsgBoxResult.Yes Then
                 mnuSave_Click(mnuSave, New System.EventArgs())
             ElseIf Confirmation = MsgBoxResult.Cancel Then
@@ -824,12 +792,9 @@ errTrap:
 	
     Public Sub mnuOpen_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuOpen.Click, OpenToolStripButton.Click, CreateFromATextFileToolStripMenuItem.Click, CreateFromATextFileToolStripMenuItem1.Click
 
-        Dim msgText As String
-
         On Error GoTo errTrap
         If m_blnListDirty Then
-            msgText = "Save contact information?"
-            Confirmation = MsgBoxAPI(msgText, MsgBoxStyle.Question + MsgBoxStyle.YesNoCancel, vbNullString)
+            Confirmation = MsgBoxAPI("Save contact information?", MsgBoxStyle.Question + MsgBoxStyle.YesNoCancel, vbNullString)
             If Confirmation = MsgBoxResult.Yes Then
                 mnuSave_Click(mnuSave, New System.EventArgs())
                 ' A cancelled Save dialog stops the open, keeping the current unsaved list.
@@ -847,8 +812,7 @@ errTrap:
 
 ' Any error while saving or opening is reported as "File not found."
 errTrap:
-        msgText = "File not found."
-        Msg = MsgBoxAPI(msgText, MsgBoxStyle.Critical, vbNullString)
+        Msg = MsgBoxAPI("File not found.", MsgBoxStyle.Critical, vbNullString)
     End Sub
 	
     Public Sub mnuPaste_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuPaste.Click, PasteToolStripButton.Click, mnuContactPasteShortcut.Click
@@ -934,10 +898,7 @@ errTrap:
             frmSearch.ShowDialog()
             m_blnListDirty = True
         Else
-            Dim msgText As String = "No contacts are loaded." & vbCrLf & vbCrLf & "Would you like to open a contact list now?"
-            Dim msgType As MsgBoxStyle = MsgBoxStyle.Question + MsgBoxStyle.YesNoCancel
-            Dim caption As String = Nothing
-            Msg = MsgBoxAPI(msgText, msgType, caption)
+            Msg = MsgBoxAPI("No contacts are loaded." & vbCrLf & vbCrLf & "Would you like to open a contact list now?", MsgBoxStyle.Question + MsgBoxStyle.YesNoCancel)
             If Msg = MsgBoxResult.Yes Then
                 mnuOpen_Click(mnuOpen, New System.EventArgs())
             End If

@@ -82,8 +82,6 @@ Friend Class frmRemoves
     End Sub
 	
     Private Sub frmRemoves_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
-        Dim KeyCode As Short = eventArgs.KeyCode
-        Dim Shift As Short = eventArgs.KeyData \ &H10000
 
     End Sub
 	

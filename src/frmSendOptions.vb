@@ -75,8 +75,8 @@ Friend Class frmSendOptions
         Else
             'they DO want to send with delay . . .
             optSendWithDelay.Checked = True
-            txtNumMessages.Text = CStr(GetSetting(AppName, REGFOLDER_SETTINGS, REGKEY_SETTINGS_SEND_NUM_MESSAGES, "5"))
-            txtNumSeconds.Text = CStr(GetSetting(AppName, REGFOLDER_SETTINGS, REGKEY_SETTINGS_SEND_NUM_SECONDS, "60"))
+            txtNumMessages.Text = GetSetting(AppName, REGFOLDER_SETTINGS, REGKEY_SETTINGS_SEND_NUM_MESSAGES, "5")
+            txtNumSeconds.Text = GetSetting(AppName, REGFOLDER_SETTINGS, REGKEY_SETTINGS_SEND_NUM_SECONDS, "60")
         End If
 
     End Sub

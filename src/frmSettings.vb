@@ -92,11 +92,10 @@ Friend Class frmSettings
 		
 		Dim lMailFormat As Integer
 		sDuplicates = GetSetting(AppName, REGFOLDER_SETTINGS, REGKEY_SETTINGS_DUPLICATES, CStr(1))
-		Dim sSignature As String = GetSetting(AppName, REGFOLDER_SETTINGS, "Signature", "")
 		Dim sAlwaysSignature As String
 		sAlwaysSignature = GetSetting(AppName, REGFOLDER_SETTINGS, "AlwaysAddSignature", CStr(0))
-		chkLoadDuplicates.CheckState = CStr(sDuplicates)
-		txtSignature.Text = sSignature
+		chkLoadDuplicates.CheckState = sDuplicates
+		txtSignature.Text = GetSetting(AppName, REGFOLDER_SETTINGS, "Signature", "")
 		chkAddSignature.CheckState = sAlwaysSignature
 		'Gets and sets the send priority..
 		lPriority = CInt(Val(GetSetting(AppName, REGFOLDER_SETTINGS, REGKEY_SETTINGS_MAIL_PRIORITY, CStr(SETTING_MAIL_PRIORITY_HIGH))))
@@ -124,8 +123,7 @@ Friend Class frmSettings
 		txtFrom.Text = GetSetting(AppName, REGFOLDER_SETTINGS, REGKEY_SETTINGS_FROM, "")
 		txtReplyTo.Text = GetSetting(AppName, REGFOLDER_SETTINGS, REGKEY_SETTINGS_REPLY_TO, "")
 		txtBcc.Text = GetSetting(AppName, REGFOLDER_SETTINGS, REGKEY_SETTINGS_BCC_ADDRESS, SETTING_BCC_ADDRESS_DEFAULT)
-		Dim sDefaultMergeValue As String = GetSetting(AppName, REGFOLDER_SETTINGS, REGKEY_SETTINGS_MERGE_DEFAULT, SETTING_MERGE_DEFAULT)
-		txtDefaultMergeValue.Text = sDefaultMergeValue
+		txtDefaultMergeValue.Text = GetSetting(AppName, REGFOLDER_SETTINGS, REGKEY_SETTINGS_MERGE_DEFAULT, SETTING_MERGE_DEFAULT)
 	End Sub
 	Public Sub SelectMailTab()
 		tabSettings.SelectTab(tabPageMail)
