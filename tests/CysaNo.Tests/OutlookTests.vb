@@ -1,6 +1,6 @@
 ''' <summary>
-''' Jobs 16, 17 and 20 against a mail store that the test writes in its $HOME (Outlook's stand-in
-''' reads the folder that OUTLOOK_STORE names).
+''' Outlook's contact and message imports and the remove requests, against a mail store that the
+''' test writes in its $HOME (Outlook's stand-in reads the folder that OUTLOOK_STORE names).
 ''' </summary>
 Public Class OutlookTests
 
