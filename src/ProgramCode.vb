@@ -711,7 +711,6 @@ PROC_ERR:
                         itmMessage = CType(objMessage, Outlook.MailItem)
                         strSubject = itmMessage.Subject
                         If Not String.IsNullOrEmpty(strSubject) Then
-                            strSubject = strSubject.ToUpper()
                             If strSubject.ToUpper.Contains(RemoveText.ToUpper) Then
                                 RemoveMatchingContacts(itmMessage.SenderEmailAddress)
                             End If
@@ -737,7 +736,7 @@ PROC_ERR:
     End Sub
     Sub RemoveFromFile()
         Dim ofd As New OpenFileDialog()
-        Dim strLine As String()
+        Dim strFields As String()
         Dim NumEmailAddresses As Long
         Dim strAddress As String
         Dim intFileNumber As Short
@@ -778,8 +777,8 @@ PROC_ERR:
                 strAddress = Trim$(LineInput(intFileNumber))
                 ' Only the first tab-separated field is used, so a saved contact list also works
                 ' as a remove list.
-                strLine = strAddress.Split(vbTab, 3, StringSplitOptions.None)
-                strAddress = strLine(0)
+                strFields = strAddress.Split(vbTab, 3, StringSplitOptions.None)
+                strAddress = strFields(0)
                 RemoveMatchingContacts(strAddress)
 
                 System.Windows.Forms.Application.DoEvents()
