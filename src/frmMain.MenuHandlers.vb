@@ -561,8 +561,7 @@ Partial Friend Class frmMain
 	
     Public Sub mnuCopy_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuCopy.Click, CopyToolStripButton.Click
 
-        ' The grid, the HTML body and other controls each copy differently. Other controls get a
-        ' real Ctrl+C through SendKeys.
+        ' The grid, the HTML body and a text box each copy differently.
         If ActiveControl Is grdContacts Then
 
             ' Only process if something is
@@ -576,10 +575,8 @@ Partial Friend Class frmMain
 
         ElseIf ActiveControl Is txtEmailBody Then
             txtEmailBody.TextCopy()
-        Else
-            ' Not grdContacts - let default processing do the work.
-            ' ----------------------------------------------------
-            SendKeys.Send("^{C}")
+        ElseIf TypeOf ActiveControl Is System.Windows.Forms.TextBox Then
+            CType(ActiveControl, System.Windows.Forms.TextBox).Copy()
         End If
 
         ShowHourGlass(False)
@@ -604,9 +601,8 @@ Partial Friend Class frmMain
 
         ElseIf ActiveControl Is txtEmailBody Then
             txtEmailBody.TextCut()
-        Else
-            ' Not grdContacts - let default processing do the work
-            SendKeys.Send("^{X}")
+        ElseIf TypeOf ActiveControl Is System.Windows.Forms.TextBox Then
+            CType(ActiveControl, System.Windows.Forms.TextBox).Cut()
         End If
 
         ShowHourGlass(False)
@@ -825,8 +821,8 @@ errTrap:
 
         ElseIf ActiveControl Is txtEmailBody Then
             txtEmailBody.TextPaste()
-        Else
-            SendKeys.Send("^{V}")
+        ElseIf TypeOf ActiveControl Is System.Windows.Forms.TextBox Then
+            CType(ActiveControl, System.Windows.Forms.TextBox).Paste()
         End If
 
         ShowHourGlass(False)

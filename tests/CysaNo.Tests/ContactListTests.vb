@@ -153,6 +153,23 @@ Public Class ContactListTests
     End Sub
 
     <Fact>
+    Public Sub EditMenuCutsCopiesAndPastesInTheFocusedTextBox()
+        Ui.Run(Sub()
+                   Main.txtEmailSubject.Text = "Hello subject"
+                   Main.ActiveControl = Main.txtEmailSubject
+                   Main.txtEmailSubject.Select(0, 5)
+                   Main.mnuCopy_Click(Main.mnuCopy, EventArgs.Empty)
+                   Assert.Equal("Hello", Clipboard.GetText())
+                   Main.mnuCut_Click(Main.mnuCut, EventArgs.Empty)
+                   Assert.Equal(" subject", Main.txtEmailSubject.Text)
+                   Main.txtFindAddress.Text = ""
+                   Main.ActiveControl = Main.txtFindAddress
+                   Main.mnuPaste_Click(Main.mnuPaste, EventArgs.Empty)
+                   Assert.Equal("Hello", Main.txtFindAddress.Text)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub FindSelectsTheFirstContactStartingWithTheTextAndRefusesEmptyText()
         Ui.Run(Sub()
                    Ui.NewList("al@x.com", "bob@x.com", "Bobby@y.com", "rob@z.com")
